@@ -8,7 +8,7 @@ Partial Public Class PharmacyStore_StoreIssueNew
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             _genFun.CheckSession()
-            Dim settingsBLL = New Cylaza.Sysatro.CAS.Domain.SettingsBLL()
+            Dim settingsBLL = New Cylaza.Mediware.CAS.Domain.SettingsBLL()
             Dim criteria As Criteria
             Dim hopsDisplay As HospitalSettingsDto = settingsBLL.GetHospitalSettings
             If Not IsNothing(hopsDisplay) Then
@@ -61,7 +61,7 @@ Partial Public Class PharmacyStore_StoreIssueNew
                 txtIssuedBy.Value = Session("UserName")
             End If
             LoadMandatoryFields()
-            Dim BLL = New Cylaza.Sysatro.CAS.Domain.MenuBLL
+            Dim BLL = New Cylaza.Mediware.CAS.Domain.MenuBLL
             Dim dtUsers As DataTable = BLL.GetUserMenuData(Session("HoCode"), Session("UserCode"), Session("UserName"), "PS", "S", "")
             If dtUsers.Rows.Count > 0 Then
                 Dim RightsCount As Integer = dtUsers.Select("[CMENU_UNIQUEID]='ADD_ NEWITEM _STOREISSUE'").Count
@@ -131,7 +131,7 @@ Partial Public Class PharmacyStore_StoreIssueNew
 
                 End If
             End If
-            Dim BLLParam = New Cylaza.Sysatro.CAS.Domain.PharmacyStoreBLL
+            Dim BLLParam = New Cylaza.Mediware.CAS.Domain.PharmacyStoreBLL
             Dim dtps As DataTable = BLLParam.GetStoreParams(Session("StoreCounter"))
 
             If Not IsNothing(dtps) And dtps.Rows.Count > 0 Then
@@ -159,7 +159,7 @@ Partial Public Class PharmacyStore_StoreIssueNew
         Dim Store = New Object
         Try
             Store = Session("StoreCounter").ToString()
-            Dim BLLStoreIssue = New Cylaza.Sysatro.CAS.Domain.PharmacyStoreBLL
+            Dim BLLStoreIssue = New Cylaza.Mediware.CAS.Domain.PharmacyStoreBLL
             tempSiNo = BLLStoreIssue.SelectSlNo(Store)
             tempIssueNo.InnerText() = tempSiNo.ToString
             divIssueNo.Visible = False

@@ -26,7 +26,7 @@ Partial Class PharmacyStore_StoreIssueNew
             ' Val of an empty or non-numeric selection is 0, which is treated as page 1.
             Dim PageNo As Integer = Val(ddlPageNo.SelectedValue)
             If PageNo = 0 Then PageNo = 1
-            Dim srslno As String
+            Dim srslno As String = ""
             Dim dt_Reqno As DataTable
             ' Numbers shorter than six characters are zero-padded, e.g. "123" becomes "000123".
             ' The padded value is written back to the box and used for the lookup.

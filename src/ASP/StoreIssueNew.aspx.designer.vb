@@ -8,6 +8,7 @@ Imports System.Web.UI.WebControls
 Namespace ASP
 Partial Public Class pharmacystore_storeissuenew_aspx
     Inherits Global.PharmacyStore_StoreIssueNew
+    Implements Global.System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
     Private Shared __stringResource As Object
