@@ -22,6 +22,7 @@ for _ in $(seq 60); do $db -e "SELECT 1" >/dev/null 2>&1 && break; sleep 0.5; do
 if [ -z "$($db -N -e "SHOW DATABASES LIKE 'storeissue'")" ]; then
     $db -e "CREATE DATABASE storeissue; CREATE USER 'storeissue'@'127.0.0.1' IDENTIFIED BY 'storeissue'; GRANT ALL ON storeissue.* TO 'storeissue'@'127.0.0.1';"
     $db storeissue < "$root/db/schema.sql"
+    $db storeissue < "$root/db/sample.sql"
 fi
 
 mkdir -p "$run/nginx"

@@ -167,6 +167,8 @@ Partial Public Class pharmacystore_storeissuenew_aspx
         Dim target As System.Web.UI.HtmlControls.HtmlSelect = CType(sender,System.Web.UI.HtmlControls.HtmlSelect)
         Container = CType(target.BindingContainer,System.Web.UI.WebControls.RepeaterItem)
         target.Disabled = CBool(((Not (Container.DataItem("ITN_QOH") > 0)) AndAlso (Container.DataItem("SMC_ISSITCODE") = "")))
+        ' Mono's HtmlSelect clears its options when it is data-bound; binding them back keeps No., Pack, Box.
+        target.DataSource = New System.Collections.ArrayList(target.Items) : target.DataTextField = "Text" : target.DataValueField = "Value"
         
     End Sub
     

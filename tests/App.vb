@@ -1,0 +1,110 @@
+Imports System.IO
+Imports MySqlConnector
+Imports OpenQA.Selenium.Chrome
+
+''' <summary>
+''' Starts the application as the README does (scripts/start.sh), clears the rows earlier runs
+''' left, and drives the page in headless Chromium. Shared by every test.
+''' </summary>
+Public Class App
+    Implements IDisposable
+
+    Public Const BaseUrl As String = "http://127.0.0.1:8080/"
+    Public Const PageUrl As String = BaseUrl & "PharmacyStore/StoreIssueNew.aspx"
+    Private Const ConnectionString As String = "Server=127.0.0.1;Port=3307;Database=storeissue;User ID=storeissue;Password=storeissue;SslMode=None"
+    Public ReadOnly Root As String
+    Public ReadOnly Driver As ChromeDriver
+
+    Public Sub New()
+        Root = AppContext.BaseDirectory
+        Do Until File.Exists(Path.Combine(Root, "scripts", "start.sh"))
+            Root = Path.GetDirectoryName(Root.TrimEnd("/"c))
+        Loop
+        RunScript("start.sh")
+        Execute("DELETE FROM STORE_ISSUE_DETL; DELETE FROM STORE_ISSUE; DELETE FROM STORE_REQ_DETL; DELETE FROM STORE_REQ; DELETE FROM STORE_STOCK;" &
+                " DELETE FROM OUTLET_STOCK; DELETE FROM OUTLET; DELETE FROM ITEM; DELETE FROM USER_MENU; DELETE FROM STORE_COUNTER WHERE ST_CODE <> 'ST1'")
+        Dim service As ChromeDriverService = ChromeDriverService.CreateDefaultService("/usr/bin", "chromedriver")
+        Dim options As New ChromeOptions With {.BinaryLocation = "/usr/bin/chromium"}
+        options.AddArguments("--headless", "--no-sandbox", "--disable-gpu", "--disable-quic", "--no-first-run", "--disable-background-networking",
+                             "--disable-component-update", "--disable-sync", "--window-size=1600,1000",
+                             "--user-data-dir=" & Directory.CreateTempSubdirectory("chromium").FullName)
+        Driver = New ChromeDriver(service, options)
+    End Sub
+
+    Private Sub RunScript(name As String)
+        Dim info As New ProcessStartInfo("bash", Path.Combine(Root, "scripts", name)) With {.WorkingDirectory = Root, .RedirectStandardOutput = True}
+        Using process As Process = Process.Start(info)
+            process.StandardOutput.ReadToEnd()
+            process.WaitForExit()
+            If process.ExitCode <> 0 Then Throw New InvalidOperationException(name & " failed with exit code " & process.ExitCode)
+        End Using
+    End Sub
+
+    Public Function Execute(sql As String, ParamArray values() As Object) As Integer
+        Using con As New MySqlConnection(ConnectionString)
+            con.Open()
+            Dim cmd As New MySqlCommand(sql, con)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Return cmd.ExecuteNonQuery()
+        End Using
+    End Function
+
+    Public Function Scalar(sql As String, ParamArray values() As Object) As Object
+        Using con As New MySqlConnection(ConnectionString)
+            con.Open()
+            Dim cmd As New MySqlCommand(sql, con)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>Signs in through the stand-in and opens the page with the query given.</summary>
+    Public Sub OpenPage(user As String, userName As String, store As String, Optional query As String = "")
+        Driver.Manage().Cookies.DeleteAllCookies()
+        Driver.Navigate().GoToUrl(BaseUrl & "SignIn.aspx?UserCode=" & user & "&UserName=" & Uri.EscapeDataString(userName) & "&HoCode=H1&StoreCounter=" & store &
+                                  "&ReturnUrl=" & Uri.EscapeDataString("/PharmacyStore/StoreIssueNew.aspx" & query))
+        WaitUntil(Function() Js("return document.readyState == 'complete' && typeof Sys != 'undefined' && typeof SetQuantity == 'function'"))
+    End Sub
+
+    Public Function Js(script As String, ParamArray args() As Object) As Object
+        Return Driver.ExecuteScript(script, args)
+    End Function
+
+    Public Function Find(css As String) As IWebElement
+        Return Driver.FindElement(By.CssSelector(css))
+    End Function
+
+    ''' <summary>Waits until the condition holds and no partial post-back is running.</summary>
+    Public Sub WaitUntil(condition As Func(Of Boolean), Optional seconds As Integer = 20)
+        Dim deadline As Date = Date.Now.AddSeconds(seconds)
+        Do
+            Try
+                If CBool(Js("return typeof Sys == 'undefined' || !Sys.WebForms || !Sys.WebForms.PageRequestManager.getInstance().get_isInAsyncPostBack()")) AndAlso condition() Then Return
+            Catch ex As WebDriverException
+            End Try
+            If Date.Now > deadline Then Throw New TimeoutException("condition not met in " & seconds & " s")
+            Threading.Thread.Sleep(100)
+        Loop
+    End Sub
+
+    ''' <summary>The message the page's ShowError shows, once one shows.</summary>
+    Public Function Message() As String
+        WaitUntil(Function() Find("#divMessage").Displayed)
+        Return Find("#divMessage").Text
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Driver.Quit()
+        RunScript("stop.sh")
+    End Sub
+
+End Class
+
+<CollectionDefinition("App")>
+Public Class AppCollection
+    Implements ICollectionFixture(Of App)
+End Class
