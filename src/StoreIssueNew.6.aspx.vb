@@ -191,7 +191,7 @@ Partial Public Class PharmacyStore_StoreIssueNew
 
         ' The alternative-item header and row cells are shown only when the new-item rights value
         ' is above zero.
-        If hdnNewItemRights.Value > 0 Then
+        If Val(hdnNewItemRights.Value) > 0 Then
 
             If e.Item.ItemType = ListItemType.Header Then
                 If NewItem = False Then

@@ -108,3 +108,37 @@ End Class
 Public Class AppCollection
     Implements ICollectionFixture(Of App)
 End Class
+
+''' <summary>Rows the tests put into the store database.</summary>
+Public Module TestData
+
+    Public Sub AddStore(app As App, code As String, Optional batchSelection As String = "N", Optional excess As String = "N", Optional amountOn As String = "M", Optional issueByLogin As String = "Y")
+        app.Execute("INSERT INTO STORE_COUNTER (ST_CODE, ST_DESC, MH_CODE, PSC_BATCHSELECTION, PSC_EXCESSQTY, PSC_SIAMT, PSC_ISSUEBYLOGINUSER) VALUES (@p0, @p0, 'H1', @p1, @p2, @p3, @p4)",
+                    code, batchSelection, excess, amountOn, issueByLogin)
+    End Sub
+
+    Public Sub AddItem(app As App, code As String, description As String, Optional strip As Integer = 10, Optional pack As Integer = 5)
+        app.Execute("INSERT INTO ITEM (IT_CODE, ITC_DESC, ITN_STRIP, ITN_PACK) VALUES (@p0, @p1, @p2, @p3)", code, description, strip, pack)
+    End Sub
+
+    Public Sub AddBatch(app As App, store As String, item As String, batchNo As String, expiresInDays As Integer, qty As Decimal, mrp As Decimal, Optional rate As Decimal = 1)
+        app.Execute("INSERT INTO STORE_STOCK (ST_CODE, IT_CODE, ITC_BATCHNO, ITD_EXPDATE, ITN_QTY, ITN_MRP, ITN_PRATE) VALUES (@p0, @p1, @p2, DATE_ADD(CURDATE(), INTERVAL @p3 DAY), @p4, @p5, @p6)",
+                    store, item, batchNo, expiresInDays, qty, mrp, rate)
+    End Sub
+
+    ''' <summary>A requisition of the outlet OUT (created once) on the store; lines are item code and quantity pairs.</summary>
+    Public Sub AddRequisition(app As App, serial As String, number As String, store As String, ParamArray lines() As Object)
+        app.Execute("INSERT IGNORE INTO OUTLET (OU_CODE, OUC_DESC) VALUES ('OUT', 'Test Ward')")
+        app.Execute("INSERT INTO STORE_REQ (SRC_SLNO, SR_NO, ST_CODE, OU_CODE, SRD_DATE) VALUES (@p0, @p1, @p2, 'OUT', DATE_SUB(CURDATE(), INTERVAL 2 DAY))", serial, number, store)
+        For i As Integer = 0 To lines.Length - 1 Step 2
+            app.Execute("INSERT INTO STORE_REQ_DETL (SRC_SLNO, SRN_ORDER, IT_CODE, SRN_QTY, SRN_UOMQTY) VALUES (@p0, @p1, @p2, @p3, @p3)", serial, i \ 2 + 1, lines(i), lines(i + 1))
+        Next
+    End Sub
+
+    Public Sub GrantRights(app As App, user As String, ParamArray rights() As String)
+        For Each right As String In rights
+            app.Execute("INSERT INTO USER_MENU (MH_CODE, USER_CODE, MODULE_CODE, CMENU_UNIQUEID) VALUES ('H1', @p0, 'PS', @p1)", user, right)
+        Next
+    End Sub
+
+End Module
