@@ -75,6 +75,10 @@ Partial Class PharmacyStore_StoreIssueNew
             VarDt.Columns.Add("SMC_ISSITCODE")
             VarDt.Columns.Add("SRC_UOMTYPE")
             VarDt.Columns.Add("SRN_UOMQTY")
+            VarDt.Columns.Add("SRC_ISSUOMTYPE")
+            VarDt.Columns.Add("SRN_ISSUOMQTY")
+            VarDt.Columns.Add("MCC_BATCHRQD")
+            VarDt.Columns.Add("BELOWREORDER")
             Dim ItemTable As DataTable = CType(ViewState("ItemTable"), DataTable)
             ItemTable.CaseSensitive = True
 
@@ -161,6 +165,11 @@ Partial Class PharmacyStore_StoreIssueNew
                             dr.Item("SMC_ISSITCODE") = CType(RptItemDetails.Items(ItmCount).FindControl("hidaltitcode"), HtmlInputHidden).Value
                             dr.Item("SRC_UOMTYPE") = CType(RptItemDetails.Items(ItmCount).FindControl("hdnMedUnit"), HtmlInputHidden).Value
                             dr.Item("SRN_UOMQTY") = CType(RptItemDetails.Items(ItmCount).FindControl("hdnMedUnitQty"), HtmlInputHidden).Value
+                            ' The drawn quantity is in numbers.
+                            dr.Item("SRC_ISSUOMTYPE") = "N"
+                            dr.Item("SRN_ISSUOMQTY") = dr.Item("ISS_QTY")
+                            dr.Item("MCC_BATCHRQD") = CType(RptItemDetails.Items(ItmCount).FindControl("hiditembatchrqd"), HtmlInputHidden).Value
+                            dr.Item("BELOWREORDER") = CType(RptItemDetails.Items(ItmCount).FindControl("hdnBelowReOrder"), HtmlInputHidden).Value
 
                             VarDt.Rows.Add(dr)
                         End If
@@ -233,6 +242,10 @@ Partial Class PharmacyStore_StoreIssueNew
                     dr.Item("SMC_ISSITCODE") = CType(RptItemDetails.Items(ItmCount).FindControl("hidaltitcode"), HtmlInputHidden).Value
                     dr.Item("SRC_UOMTYPE") = CType(RptItemDetails.Items(ItmCount).FindControl("hdnMedUnit"), HtmlInputHidden).Value
                     dr.Item("SRN_UOMQTY") = CType(RptItemDetails.Items(ItmCount).FindControl("hdnMedUnitQty"), HtmlInputHidden).Value
+                    dr.Item("SRC_ISSUOMTYPE") = CType(RptItemDetails.Items(ItmCount).FindControl("hdnUnit"), HtmlInputHidden).Value
+                    dr.Item("SRN_ISSUOMQTY") = CType(RptItemDetails.Items(ItmCount).FindControl("txtIssueQty"), HtmlInputText).Value
+                    dr.Item("MCC_BATCHRQD") = CType(RptItemDetails.Items(ItmCount).FindControl("hiditembatchrqd"), HtmlInputHidden).Value
+                    dr.Item("BELOWREORDER") = CType(RptItemDetails.Items(ItmCount).FindControl("hdnBelowReOrder"), HtmlInputHidden).Value
                     VarDt.Rows.Add(dr)
                 End If
             Next

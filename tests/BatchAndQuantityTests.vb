@@ -1,0 +1,116 @@
+<Collection("App")>
+Public Class BatchAndQuantityTests
+
+    Private ReadOnly app As App
+
+    Public Sub New(app As App)
+        Me.app = app
+    End Sub
+
+    Private Function Rows() As IReadOnlyList(Of IWebElement)
+        Return app.Driver.FindElements(By.CssSelector("#divItem tr.repeater-row"))
+    End Function
+
+    Private Function Field(row As IWebElement, id As String) As IWebElement
+        Return row.FindElement(By.CssSelector("[id*=_" & id & "_]"))
+    End Function
+
+    Private Function Value(row As IWebElement, id As String) As String
+        Return Field(row, id).GetAttribute("value")
+    End Function
+
+    ''' <summary>A store picking batches by hand, an item of strip 10 and pack 2 with an early batch of 30 and a later one of 200, and a requisition for 50.</summary>
+    Private Sub OpenRequisition(store As String, Optional batchSelection As String = "Y", Optional excess As String = "N")
+        AddStore(app, store, batchSelection:=batchSelection, excess:=excess)
+        AddItem(app, store & "I", "Item " & store, 10, 2)
+        AddBatch(app, store, store & "I", store & "-LATE", 500, 200, 3)
+        AddBatch(app, store, store & "I", store & "-EARLY", 100, 30, 2)
+        AddRequisition(app, store & "R", "000050", store, store & "I", 50)
+        app.OpenPage("U4", "User Four", store, "?Req_No=000050")
+    End Sub
+
+    Private Sub TypeQuantity(row As IWebElement, unit As String, quantity As String, Optional enter As Boolean = False)
+        Field(row, "txtIssueQty").Clear()
+        Field(row, "Sel_Unit").FindElement(By.CssSelector("option[value='" & unit & "']")).Click()
+        Field(row, "txtIssueQty").SendKeys(quantity & If(enter, Keys.Enter, ""))
+    End Sub
+
+    <Fact>
+    Public Sub BatchListReplacesTheRowWithPickedBatchesUpToTheBalance()
+        OpenRequisition("B4")
+        TypeQuantity(Rows()(0), "P", "")
+        Field(Rows()(0), "txtbatchno").Click()
+        app.WaitUntil(Function() app.Find("#divRateAndStock").Displayed)
+        Dim listed = app.Driver.FindElements(By.CssSelector("#TblAutocomplte tr.trclass"))
+        Assert.Equal(2, listed.Count)
+        Assert.Contains("B4-EARLY", listed(0).Text)
+        Assert.Equal({"3", "20"}, listed.Select(Function(r) r.FindElements(By.TagName("td"))(3).Text).ToArray())
+
+        For Each box In app.Driver.FindElements(By.CssSelector("#TblAutocomplte .chkselect"))
+            box.Click()
+        Next
+        app.Find("#btChoose").Click()
+        app.WaitUntil(Function() Rows().Count = 2)
+
+        Assert.Equal({"B4-EARLY", "B4-LATE"}, Rows().Select(Function(r) Value(r, "hidBatchNo")).ToArray())
+        Assert.Equal({"30", "20"}, Rows().Select(Function(r) Value(r, "hidNoQty")).ToArray())
+        Assert.Equal({"3", "2"}, Rows().Select(Function(r) Value(r, "txtIssueQty")).ToArray())
+        Assert.Equal("50", app.Find("#lbltotissue").Text)
+        Assert.True(app.Find("#btSave").Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub BatchListSaysNoDataFoundWithoutStock()
+        AddStore(app, "N4", batchSelection:="Y")
+        AddItem(app, "N4I", "Empty Item")
+        AddRequisition(app, "N4R", "000051", "N4", "N4I", 5)
+        app.OpenPage("U4", "User Four", "N4")
+
+        Dim html As String = CStr(app.Js("var r; $.ajax({ type: 'POST', url: 'StoreIssueNew.aspx/GetRateAndStock', async: false, contentType: 'application/json; charset=utf-8', dataType: 'json'," &
+            " data: JSON.stringify({ itemcode: 'N4I', altCode: '', Curval: '', reqqty: '5', hidSrcslno: 'N4R', sesCode: 'N4', approvetype: 'N', oucode: 'OUT', issunittype: 'N', batchselection: 'Y' })," &
+            " success: function (d) { r = d.d; } }); return r;"))
+        Assert.Contains("No Data Found", html)
+        Assert.DoesNotContain("chkselect", html)
+    End Sub
+
+    <Fact>
+    Public Sub BatchDialogTicksBatchesToCoverTheQuantityAndDrawsThem()
+        OpenRequisition("D5")
+        TypeQuantity(Rows()(0), "N", "50", enter:=True)
+        app.WaitUntil(Function() app.Find("#divBatchDialog").Displayed)
+        Dim ticks = app.Driver.FindElements(By.CssSelector("#divBatchDialog .chkSelBatch"))
+        Assert.Equal(2, ticks.Count)
+        Assert.True(ticks.All(Function(t) t.Selected))
+        Assert.Equal({"10", "2", "0", "50"}, {"#lblQtyinPack", "#lblQtyinBox", "#lblPrevissQty", "#lblBalQty"}.Select(Function(id) app.Find(id).Text).ToArray())
+
+        app.Driver.FindElements(By.CssSelector(".ui-dialog-buttonpane button")).First(Function(b) b.Text = "OK").Click()
+        app.WaitUntil(Function() Rows().Count = 2)
+
+        Assert.Equal({"D5-EARLY", "D5-LATE"}, Rows().Select(Function(r) Value(r, "hidBatchNo")).ToArray())
+        Assert.Equal({"30", "20"}, Rows().Select(Function(r) Value(r, "hidNoQty")).ToArray())
+        Assert.Equal("50", app.Find("#lbltotissue").Text)
+    End Sub
+
+    <Fact>
+    Public Sub QuantityInPacksAndBoxesCountsInNumbers()
+        OpenRequisition("U6", batchSelection:="N")
+        Dim row As IWebElement = Rows()(0)
+        For Each entry In {({"P", "2", "20"}), ({"B", "1", "20"}), ({"N", "7", "7"})}
+            TypeQuantity(row, entry(0), entry(1))
+            Assert.Equal(entry(2), Value(row, "hidNoQty"))
+            Assert.Equal(entry(2), Value(row, "txtNoQty"))
+            Assert.Equal(entry(0), Value(row, "hdnUnit"))
+        Next
+        Assert.Equal((7 + 20).ToString(), app.Find("#lbltotissue").Text)
+    End Sub
+
+    <Fact>
+    Public Sub QuantityOverTheBalanceIsRefusedWithoutExcess()
+        OpenRequisition("X6", batchSelection:="N")
+        TypeQuantity(Rows()(0), "P", "6")
+        Assert.Equal("Issue Quantity is Greater than Balance Quantity", app.Message())
+        Assert.Equal("0", Value(Rows()(0), "hidNoQty"))
+        Assert.Equal("0", Value(Rows()(0), "txtIssueQty"))
+    End Sub
+
+End Class
