@@ -103,7 +103,7 @@ Partial Class PharmacyStore_StoreIssueNew
                                     Dim rowItcode As String
                                     rowItcode = CType(RptItemDetails.Items(i).FindControl("hidItCode"), HtmlInputHidden).Value
                                     If CType(RptItemDetails.Items(i).FindControl("hidaltitcode"), HtmlInputHidden).Value <> "" Then
-                                        Dim SameItemCodeCount = arrListItems.Where(Function(p) p.SIC_ITCSLNO = altItcode).Count()
+                                        Dim SameItemCodeCount = arrListItems.Where(Function(p) p.SMC_ISSITCODE = altItcode AndAlso p.IT_CODE <> rowItcode).Count()
                                         If SameItemCodeCount > 0 Then
                                             _genFun.RunScript(Me, "ShowError('Warning','Alternative Item Duplication');", False)
                                             CType(RptItemDetails.Items(i).FindControl("txtAlternativeItem"), HtmlInputText).Disabled = False
