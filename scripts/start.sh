@@ -17,7 +17,7 @@ if [ ! -d "$run/db" ]; then
     mariadb-install-db --no-defaults --datadir="$run/db" --user=root --auth-root-authentication-method=socket --skip-test-db >"$run/mariadb-install.log" 2>&1
 fi
 mariadbd --no-defaults --datadir="$run/db" --socket="$run/mysql.sock" --pid-file="$run/mysql.pid" --port="$db_port" \
-    --bind-address=127.0.0.1 --user=root --log-error="$run/mariadb.log" &
+    --bind-address=127.0.0.1 --user=root --log-error="$run/mariadb.log" >>"$run/mariadb.log" 2>&1 &
 for _ in $(seq 60); do $db -e "SELECT 1" >/dev/null 2>&1 && break; sleep 0.5; done
 if [ -z "$($db -N -e "SHOW DATABASES LIKE 'storeissue'")" ]; then
     $db -e "CREATE DATABASE storeissue; CREATE USER 'storeissue'@'127.0.0.1' IDENTIFIED BY 'storeissue'; GRANT ALL ON storeissue.* TO 'storeissue'@'127.0.0.1';"
@@ -56,5 +56,5 @@ http {
 }
 CONF
 nginx -c "$run/nginx.conf"
-for _ in $(seq 120); do curl -s -o /dev/null "http://127.0.0.1:$port/SignIn.aspx" && break; sleep 0.5; done
+for _ in $(seq 120); do curl -sf -o /dev/null "http://127.0.0.1:$port/SignIn.aspx" && break; sleep 0.5; done
 echo "Store Issue: http://127.0.0.1:$port/PharmacyStore/StoreIssueNew.aspx (sign in at http://127.0.0.1:$port/SignIn.aspx)"

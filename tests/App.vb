@@ -22,7 +22,7 @@ Public Class App
         Loop
         RunScript("start.sh")
         Execute("DELETE FROM STORE_ISSUE_DETL; DELETE FROM STORE_ISSUE; DELETE FROM STORE_REQ_DETL; DELETE FROM STORE_REQ; DELETE FROM STORE_STOCK;" &
-                " DELETE FROM OUTLET_STOCK; DELETE FROM OUTLET; DELETE FROM ITEM; DELETE FROM USER_MENU; DELETE FROM STORE_COUNTER WHERE ST_CODE <> 'ST1'")
+                " DELETE FROM OUTLET_STOCK; DELETE FROM OUTLET; DELETE FROM ITEM; DELETE FROM USER_MENU; DELETE FROM STORE_COUNTER WHERE ST_CODE <> 'ST1'; DELETE FROM HOSPITAL WHERE MH_CODE <> 'H1'")
         Dim service As ChromeDriverService = ChromeDriverService.CreateDefaultService("/usr/bin", "chromedriver")
         Dim options As New ChromeOptions With {.BinaryLocation = "/usr/bin/chromium"}
         options.AddArguments("--headless", "--no-sandbox", "--disable-gpu", "--disable-quic", "--no-first-run", "--disable-background-networking",
@@ -63,9 +63,9 @@ Public Class App
     End Function
 
     ''' <summary>Signs in through the stand-in and opens the page with the query given.</summary>
-    Public Sub OpenPage(user As String, userName As String, store As String, Optional query As String = "")
+    Public Sub OpenPage(user As String, userName As String, store As String, Optional query As String = "", Optional hospital As String = "H1")
         Driver.Manage().Cookies.DeleteAllCookies()
-        Driver.Navigate().GoToUrl(BaseUrl & "SignIn.aspx?UserCode=" & user & "&UserName=" & Uri.EscapeDataString(userName) & "&HoCode=H1&StoreCounter=" & store &
+        Driver.Navigate().GoToUrl(BaseUrl & "SignIn.aspx?UserCode=" & user & "&UserName=" & Uri.EscapeDataString(userName) & "&HoCode=" & hospital & "&StoreCounter=" & store &
                                   "&ReturnUrl=" & Uri.EscapeDataString("/PharmacyStore/StoreIssueNew.aspx" & query))
         WaitUntil(Function() Js("return document.readyState == 'complete' && typeof Sys != 'undefined' && typeof SetQuantity == 'function'"))
     End Sub
@@ -112,9 +112,9 @@ End Class
 ''' <summary>Rows the tests put into the store database.</summary>
 Public Module TestData
 
-    Public Sub AddStore(app As App, code As String, Optional batchSelection As String = "N", Optional excess As String = "N", Optional amountOn As String = "M", Optional issueByLogin As String = "Y")
-        app.Execute("INSERT INTO STORE_COUNTER (ST_CODE, ST_DESC, MH_CODE, PSC_BATCHSELECTION, PSC_EXCESSQTY, PSC_SIAMT, PSC_ISSUEBYLOGINUSER) VALUES (@p0, @p0, 'H1', @p1, @p2, @p3, @p4)",
-                    code, batchSelection, excess, amountOn, issueByLogin)
+    Public Sub AddStore(app As App, code As String, Optional batchSelection As String = "N", Optional excess As String = "N", Optional amountOn As String = "M", Optional issueByLogin As String = "Y", Optional hospital As String = "H1")
+        app.Execute("INSERT INTO STORE_COUNTER (ST_CODE, ST_DESC, MH_CODE, PSC_BATCHSELECTION, PSC_EXCESSQTY, PSC_SIAMT, PSC_ISSUEBYLOGINUSER) VALUES (@p0, @p0, @p5, @p1, @p2, @p3, @p4)",
+                    code, batchSelection, excess, amountOn, issueByLogin, hospital)
     End Sub
 
     Public Sub AddItem(app As App, code As String, description As String, Optional strip As Integer = 10, Optional pack As Integer = 5)

@@ -23,4 +23,17 @@ Public Class OpenScreenTests
         Assert.Contains("/SignIn.aspx", app.Driver.Url)
     End Sub
 
+    <Fact>
+    Public Sub CentralStoreListsHospitalsAndIssuerIsLeftToTheUserWhenSettingsSayNo()
+        app.Execute("INSERT INTO HOSPITAL (MH_CODE, MH_NAME, MH_CENTRALSTORE) VALUES ('HC', 'Central Hospital', 'Y')")
+        AddStore(app, "J1C", issueByLogin:="N", hospital:="HC")
+
+        app.OpenPage("J1C", "Carl Central", "J1C", hospital:="HC")
+
+        Assert.True(app.Find("#hospname").Displayed)
+        Assert.Equal({"Central Hospital", "Main Hospital"}, app.Driver.FindElements(By.CssSelector("#ddlHospital option")).Select(Function(o) o.Text).ToArray())
+        Assert.Equal("", app.Find("#txtIssuedBy").GetAttribute("value"))
+        Assert.Equal("1", app.Find("#tempIssueNo").Text)
+    End Sub
+
 End Class
