@@ -7,17 +7,9 @@ Public Class AlternativeItemTests
         Me.app = app
     End Sub
 
-    Private Function Rows() As IReadOnlyList(Of IWebElement)
-        Return app.Driver.FindElements(By.CssSelector("#divItem tr.repeater-row"))
-    End Function
-
-    Private Function Field(row As IWebElement, id As String) As IWebElement
-        Return row.FindElement(By.CssSelector("[id*=_" & id & "_]"))
-    End Function
-
     Private Sub PickAlternative(rowIndex As Integer, word As String, expected As String)
-        Field(Rows()(rowIndex), "chkAlternativeItem").Click()
-        Field(Rows()(rowIndex), "txtAlternativeItem").SendKeys(word)
+        App.Field(app.Rows()(rowIndex), "chkAlternativeItem").Click()
+        App.Field(app.Rows()(rowIndex), "txtAlternativeItem").SendKeys(word)
         app.WaitUntil(Function() app.Driver.FindElements(By.CssSelector("#divAltItemList .altItem")).Count > 0)
         Dim listed = app.Driver.FindElements(By.CssSelector("#divAltItemList .altItem"))
         Assert.Equal(1, listed.Count)
@@ -37,16 +29,16 @@ Public Class AlternativeItemTests
         app.OpenPage("U10", "User Ten", "A10", "?Req_No=000100")
 
         PickAlternative(0, "cetir", "Cetirizine 5mg Syrup")
-        Assert.Equal("A10C", Field(Rows()(0), "hidaltitcode").GetAttribute("value"))
-        Assert.Equal("100", Field(Rows()(0), "hidaltqoh").GetAttribute("value"))
+        Assert.Equal("A10C", App.Field(app.Rows()(0), "hidaltitcode").GetAttribute("value"))
+        Assert.Equal("100", App.Field(app.Rows()(0), "hidaltqoh").GetAttribute("value"))
 
-        Field(Rows()(0), "txtbatchno").Click()
+        App.Field(app.Rows()(0), "txtbatchno").Click()
         app.WaitUntil(Function() app.Find("#divRateAndStock").Displayed)
         Assert.Contains("C-1", app.Find("#TblAutocomplte").Text)
         app.Find("#TblAutocomplte .chkselect").Click()
         app.Find("#btChoose").Click()
-        app.WaitUntil(Function() Field(Rows()(0), "hidBatchNo").GetAttribute("value") = "C-1")
-        Assert.Equal("20", Field(Rows()(0), "hidNoQty").GetAttribute("value"))
+        app.WaitUntil(Function() App.Field(app.Rows()(0), "hidBatchNo").GetAttribute("value") = "C-1")
+        Assert.Equal("20", App.Field(app.Rows()(0), "hidNoQty").GetAttribute("value"))
 
         app.Find("#txtReceivedBy").SendKeys("Nurse")
         app.Find("#btSave").Click()
@@ -75,7 +67,7 @@ Public Class AlternativeItemTests
 
         PickAlternative(0, "xeno", "Xeno Common (DC-1)")
         PickAlternative(1, "xeno", "Xeno Common (DC-1)")
-        Assert.Equal("DC-1", Field(Rows()(1), "hidBatchNo").GetAttribute("value"))
+        Assert.Equal("DC-1", App.Field(app.Rows()(1), "hidBatchNo").GetAttribute("value"))
         app.Find("#txtReceivedBy").SendKeys("Nurse")
         app.Find("#btSave").Click()
         Assert.Equal("Alternative Item Duplication", app.Message())

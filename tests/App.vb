@@ -41,24 +41,21 @@ Public Class App
     End Sub
 
     Public Function Execute(sql As String, ParamArray values() As Object) As Integer
-        Using con As New MySqlConnection(ConnectionString)
-            con.Open()
-            Dim cmd As New MySqlCommand(sql, con)
-            For i As Integer = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, values(i))
-            Next
-            Return cmd.ExecuteNonQuery()
-        End Using
+        Return CInt(Run(sql, values, Function(cmd) cmd.ExecuteNonQuery()))
     End Function
 
     Public Function Scalar(sql As String, ParamArray values() As Object) As Object
+        Return Run(sql, values, Function(cmd) cmd.ExecuteScalar())
+    End Function
+
+    Private Function Run(sql As String, values() As Object, action As Func(Of MySqlCommand, Object)) As Object
         Using con As New MySqlConnection(ConnectionString)
             con.Open()
             Dim cmd As New MySqlCommand(sql, con)
             For i As Integer = 0 To values.Length - 1
                 cmd.Parameters.AddWithValue("@p" & i, values(i))
             Next
-            Return cmd.ExecuteScalar()
+            Return action(cmd)
         End Using
     End Function
 
@@ -76,6 +73,20 @@ Public Class App
 
     Public Function Find(css As String) As IWebElement
         Return Driver.FindElement(By.CssSelector(css))
+    End Function
+
+    ''' <summary>The item rows of the screen.</summary>
+    Public Function Rows() As IReadOnlyList(Of IWebElement)
+        Return Driver.FindElements(By.CssSelector("#divItem tr.repeater-row"))
+    End Function
+
+    ''' <summary>A control of an item row by its server id.</summary>
+    Public Shared Function Field(row As IWebElement, id As String) As IWebElement
+        Return row.FindElement(By.CssSelector("[id*=_" & id & "_]"))
+    End Function
+
+    Public Shared Function Value(row As IWebElement, id As String) As String
+        Return Field(row, id).GetAttribute("value")
     End Function
 
     ''' <summary>Waits until the condition holds and no partial post-back is running.</summary>

@@ -7,18 +7,6 @@ Public Class BatchAndQuantityTests
         Me.app = app
     End Sub
 
-    Private Function Rows() As IReadOnlyList(Of IWebElement)
-        Return app.Driver.FindElements(By.CssSelector("#divItem tr.repeater-row"))
-    End Function
-
-    Private Function Field(row As IWebElement, id As String) As IWebElement
-        Return row.FindElement(By.CssSelector("[id*=_" & id & "_]"))
-    End Function
-
-    Private Function Value(row As IWebElement, id As String) As String
-        Return Field(row, id).GetAttribute("value")
-    End Function
-
     ''' <summary>A store picking batches by hand, an item of strip 10 and pack 2 with an early batch of 30 and a later one of 200, and a requisition for 50.</summary>
     Private Sub OpenRequisition(store As String, Optional batchSelection As String = "Y", Optional excess As String = "N")
         AddStore(app, store, batchSelection:=batchSelection, excess:=excess)
@@ -30,16 +18,16 @@ Public Class BatchAndQuantityTests
     End Sub
 
     Private Sub TypeQuantity(row As IWebElement, unit As String, quantity As String, Optional enter As Boolean = False)
-        Field(row, "txtIssueQty").Clear()
-        Field(row, "Sel_Unit").FindElement(By.CssSelector("option[value='" & unit & "']")).Click()
-        Field(row, "txtIssueQty").SendKeys(quantity & If(enter, Keys.Enter, ""))
+        App.Field(row, "txtIssueQty").Clear()
+        App.Field(row, "Sel_Unit").FindElement(By.CssSelector("option[value='" & unit & "']")).Click()
+        App.Field(row, "txtIssueQty").SendKeys(quantity & If(enter, Keys.Enter, ""))
     End Sub
 
     <Fact>
     Public Sub BatchListReplacesTheRowWithPickedBatchesUpToTheBalance()
         OpenRequisition("B4")
-        TypeQuantity(Rows()(0), "P", "")
-        Field(Rows()(0), "txtbatchno").Click()
+        TypeQuantity(app.Rows()(0), "P", "")
+        App.Field(app.Rows()(0), "txtbatchno").Click()
         app.WaitUntil(Function() app.Find("#divRateAndStock").Displayed)
         Dim listed = app.Driver.FindElements(By.CssSelector("#TblAutocomplte tr.trclass"))
         Assert.Equal(2, listed.Count)
@@ -50,11 +38,11 @@ Public Class BatchAndQuantityTests
             box.Click()
         Next
         app.Find("#btChoose").Click()
-        app.WaitUntil(Function() Rows().Count = 2)
+        app.WaitUntil(Function() app.Rows().Count = 2)
 
-        Assert.Equal({"B4-EARLY", "B4-LATE"}, Rows().Select(Function(r) Value(r, "hidBatchNo")).ToArray())
-        Assert.Equal({"30", "20"}, Rows().Select(Function(r) Value(r, "hidNoQty")).ToArray())
-        Assert.Equal({"3", "2"}, Rows().Select(Function(r) Value(r, "txtIssueQty")).ToArray())
+        Assert.Equal({"B4-EARLY", "B4-LATE"}, app.Rows().Select(Function(r) App.Value(r, "hidBatchNo")).ToArray())
+        Assert.Equal({"30", "20"}, app.Rows().Select(Function(r) App.Value(r, "hidNoQty")).ToArray())
+        Assert.Equal({"3", "2"}, app.Rows().Select(Function(r) App.Value(r, "txtIssueQty")).ToArray())
         Assert.Equal("50", app.Find("#lbltotissue").Text)
         Assert.True(app.Find("#btSave").Enabled)
     End Sub
@@ -76,7 +64,7 @@ Public Class BatchAndQuantityTests
     <Fact>
     Public Sub BatchDialogTicksBatchesToCoverTheQuantityAndDrawsThem()
         OpenRequisition("D5")
-        TypeQuantity(Rows()(0), "N", "50", enter:=True)
+        TypeQuantity(app.Rows()(0), "N", "50", enter:=True)
         app.WaitUntil(Function() app.Find("#divBatchDialog").Displayed)
         Dim ticks = app.Driver.FindElements(By.CssSelector("#divBatchDialog .chkSelBatch"))
         Assert.Equal(2, ticks.Count)
@@ -84,22 +72,22 @@ Public Class BatchAndQuantityTests
         Assert.Equal({"10", "2", "0", "50"}, {"#lblQtyinPack", "#lblQtyinBox", "#lblPrevissQty", "#lblBalQty"}.Select(Function(id) app.Find(id).Text).ToArray())
 
         app.Driver.FindElements(By.CssSelector(".ui-dialog-buttonpane button")).First(Function(b) b.Text = "OK").Click()
-        app.WaitUntil(Function() Rows().Count = 2)
+        app.WaitUntil(Function() app.Rows().Count = 2)
 
-        Assert.Equal({"D5-EARLY", "D5-LATE"}, Rows().Select(Function(r) Value(r, "hidBatchNo")).ToArray())
-        Assert.Equal({"30", "20"}, Rows().Select(Function(r) Value(r, "hidNoQty")).ToArray())
+        Assert.Equal({"D5-EARLY", "D5-LATE"}, app.Rows().Select(Function(r) App.Value(r, "hidBatchNo")).ToArray())
+        Assert.Equal({"30", "20"}, app.Rows().Select(Function(r) App.Value(r, "hidNoQty")).ToArray())
         Assert.Equal("50", app.Find("#lbltotissue").Text)
     End Sub
 
     <Fact>
     Public Sub QuantityInPacksAndBoxesCountsInNumbers()
         OpenRequisition("U6", batchSelection:="N")
-        Dim row As IWebElement = Rows()(0)
+        Dim row As IWebElement = app.Rows()(0)
         For Each entry In {({"P", "2", "20"}), ({"B", "1", "20"}), ({"N", "7", "7"})}
             TypeQuantity(row, entry(0), entry(1))
-            Assert.Equal(entry(2), Value(row, "hidNoQty"))
-            Assert.Equal(entry(2), Value(row, "txtNoQty"))
-            Assert.Equal(entry(0), Value(row, "hdnUnit"))
+            Assert.Equal(entry(2), App.Value(row, "hidNoQty"))
+            Assert.Equal(entry(2), App.Value(row, "txtNoQty"))
+            Assert.Equal(entry(0), App.Value(row, "hdnUnit"))
         Next
         Assert.Equal((7 + 20).ToString(), app.Find("#lbltotissue").Text)
     End Sub
@@ -107,10 +95,10 @@ Public Class BatchAndQuantityTests
     <Fact>
     Public Sub QuantityOverTheBalanceIsRefusedWithoutExcess()
         OpenRequisition("X6", batchSelection:="N")
-        TypeQuantity(Rows()(0), "P", "6")
+        TypeQuantity(app.Rows()(0), "P", "6")
         Assert.Equal("Issue Quantity is Greater than Balance Quantity", app.Message())
-        Assert.Equal("0", Value(Rows()(0), "hidNoQty"))
-        Assert.Equal("0", Value(Rows()(0), "txtIssueQty"))
+        Assert.Equal("0", App.Value(app.Rows()(0), "hidNoQty"))
+        Assert.Equal("0", App.Value(app.Rows()(0), "txtIssueQty"))
     End Sub
 
 End Class

@@ -7,14 +7,6 @@ Public Class FindRequisitionTests
         Me.app = app
     End Sub
 
-    Private Function Rows() As IReadOnlyList(Of IWebElement)
-        Return app.Driver.FindElements(By.CssSelector("#divItem tr.repeater-row"))
-    End Function
-
-    Private Function Field(row As IWebElement, id As String) As String
-        Return row.FindElement(By.CssSelector("[id*=_" & id & "_]")).GetAttribute("value")
-    End Function
-
     Private Sub Search(number As String)
         app.Js("$('#divMessage').hide().text('')")
         Dim box As IWebElement = app.Find("#txtReqNo")
@@ -39,12 +31,12 @@ Public Class FindRequisitionTests
         Assert.Equal("Test Ward", app.Find("#txtOutlet").GetAttribute("value"))
         Assert.Equal(Date.Today.AddDays(-2).ToString("dd/MM/yyyy"), app.Find("#Div_Request_Date").Text)
         Assert.Equal(Date.Today.ToString("dd/MM/yyyy"), app.Find("#Div_Issue_Date").Text)
-        Dim found = Rows()
+        Dim found = app.Rows()
         Assert.Equal(3, found.Count)
-        Assert.Equal({"A-EARLY", "A-LATE", "B-ONE"}, found.Select(Function(r) Field(r, "hidBatchNo")).ToArray())
-        Assert.Equal({"40", "60", "20"}, found.Select(Function(r) Field(r, "hidNoQty")).ToArray())
-        Assert.Equal({"100", "100", "20"}, found.Select(Function(r) Field(r, "hidbalqty")).ToArray())
-        Assert.Equal({"340", "340", "500"}, found.Select(Function(r) Field(r, "hidQoh")).ToArray())
+        Assert.Equal({"A-EARLY", "A-LATE", "B-ONE"}, found.Select(Function(r) App.Value(r, "hidBatchNo")).ToArray())
+        Assert.Equal({"40", "60", "20"}, found.Select(Function(r) App.Value(r, "hidNoQty")).ToArray())
+        Assert.Equal({"100", "100", "20"}, found.Select(Function(r) App.Value(r, "hidbalqty")).ToArray())
+        Assert.Equal({"340", "340", "500"}, found.Select(Function(r) App.Value(r, "hidQoh")).ToArray())
         Assert.Equal("120", app.Find("#lbltotissue").Text)
         Assert.Equal("346.00", app.Find("#lblamount").Text)
         Assert.True(app.Find("#btSave").Enabled)
@@ -72,7 +64,7 @@ Public Class FindRequisitionTests
                               ({"23", "Request Already Issued"}), ({"24", "No Batch Found"})}
             Search(expected(0))
             Assert.Equal(expected(1), app.Message())
-            Assert.Empty(Rows())
+            Assert.Empty(app.Rows())
         Next
     End Sub
 
@@ -86,10 +78,10 @@ Public Class FindRequisitionTests
         AddRequisition(app, "Y2R1", "000025", "Y2", "Y2A", 10, "Y2B", 4)
         app.OpenPage("U2", "User Two", "Y2", "?Req_No=000025")
 
-        Dim found = Rows()
-        Assert.Equal({"Y2A", "Y2B"}, found.Select(Function(r) Field(r, "hidItCode")).ToArray())
-        Assert.Equal({"", ""}, found.Select(Function(r) Field(r, "hidBatchNo")).ToArray())
-        Assert.Equal({"60", "0"}, found.Select(Function(r) Field(r, "hidQoh")).ToArray())
+        Dim found = app.Rows()
+        Assert.Equal({"Y2A", "Y2B"}, found.Select(Function(r) App.Value(r, "hidItCode")).ToArray())
+        Assert.Equal({"", ""}, found.Select(Function(r) App.Value(r, "hidBatchNo")).ToArray())
+        Assert.Equal({"60", "0"}, found.Select(Function(r) App.Value(r, "hidQoh")).ToArray())
         Assert.False(app.Find("#btSave").Enabled)
     End Sub
 
@@ -105,18 +97,18 @@ Public Class FindRequisitionTests
 
         Assert.True(app.Find("#divPageNo").Displayed)
         Assert.Equal("Showing items 2 of 3", app.Find("#divpendingAlert").Text)
-        Assert.Equal({"P3A", "P3B"}, Rows().Select(Function(r) Field(r, "hidItCode")).ToArray())
+        Assert.Equal({"P3A", "P3B"}, app.Rows().Select(Function(r) App.Value(r, "hidItCode")).ToArray())
 
         Assert.Equal({"1", "2"}, app.Driver.FindElements(By.CssSelector("#ddlPageNo option")).Select(Function(o) o.Text).ToArray())
         app.Find("#ddlPageNo option[value='2']").Click()
-        app.WaitUntil(Function() Rows().Count = 1)
-        Assert.Equal("P3C", Field(Rows()(0), "hidItCode"))
+        app.WaitUntil(Function() app.Rows().Count = 1)
+        Assert.Equal("P3C", App.Value(app.Rows()(0), "hidItCode"))
         Assert.Equal("Showing items 1 of 3", app.Find("#divpendingAlert").Text)
 
         app.Find("#btnItemList").Click()
         app.Find("#chkP3B").Click()
         app.Find("#btnItemOk").Click()
-        app.WaitUntil(Function() Rows().Count = 1 AndAlso Field(Rows()(0), "hidItCode") = "P3B")
+        app.WaitUntil(Function() app.Rows().Count = 1 AndAlso App.Value(app.Rows()(0), "hidItCode") = "P3B")
         Assert.Equal("Showing items 1 of 3", app.Find("#divpendingAlert").Text)
     End Sub
 

@@ -7,14 +7,6 @@ Public Class SaveDeletePrintTests
         Me.app = app
     End Sub
 
-    Private Function Rows() As IReadOnlyList(Of IWebElement)
-        Return app.Driver.FindElements(By.CssSelector("#divItem tr.repeater-row"))
-    End Function
-
-    Private Function Field(row As IWebElement, id As String) As IWebElement
-        Return row.FindElement(By.CssSelector("[id*=_" & id & "_]"))
-    End Function
-
     ''' <summary>A store that proposes batches, an item with batches of 40 (early) and 300, a requisition for 100 of it, opened.</summary>
     Private Sub OpenRequisition(store As String, user As String, Optional issueByLogin As String = "Y")
         AddStore(app, store, issueByLogin:=issueByLogin)
@@ -95,19 +87,19 @@ Public Class SaveDeletePrintTests
         Assert.Equal("Request has already been cancelled", app.Message())
         app.Execute("UPDATE STORE_REQ SET SRC_CANCEL = 'N' WHERE SRC_SLNO = 'C7R'")
 
-        Dim late As IWebElement = Field(Rows()(1), "txtIssueQty")
+        Dim late As IWebElement = App.Field(app.Rows()(1), "txtIssueQty")
         late.Clear()
         late.SendKeys("70")
         Save()
         Assert.Equal("Issuing Qty for the Item Item C7 is Greater than Requested/Balance Qty", app.Message())
 
-        late = Field(Rows()(1), "txtIssueQty")
+        late = App.Field(app.Rows()(1), "txtIssueQty")
         late.Clear()
         late.SendKeys("60")
         app.Execute("UPDATE STORE_STOCK SET ITN_QTY = 10 WHERE ITC_BATCHNO = 'C7-EARLY'")
         Save()
         Assert.Equal("Insufficient batch stock for the Item Item C7", app.Message())
-        Assert.Contains("rowError", Rows()(0).GetAttribute("class"))
+        Assert.Contains("rowError", app.Rows()(0).GetAttribute("class"))
         Assert.Equal(0L, CLng(app.Scalar("SELECT COUNT(*) FROM STORE_ISSUE WHERE ST_CODE = 'C7'")))
         Assert.Equal(300D, Stock("C7", "C7-LATE"))
     End Sub
@@ -119,8 +111,8 @@ Public Class SaveDeletePrintTests
         AddBatch(app, "Z7", "Z7I", "Z7-1", 100, 50, 1)
         AddRequisition(app, "Z7R", "000071", "Z7", "Z7I", 10)
         app.OpenPage("U7Z", "User Z", "Z7", "?Req_No=000071")
-        Field(Rows()(0), "txtIssueQty").Clear()
-        Field(Rows()(0), "txtIssueQty").SendKeys("0")
+        App.Field(app.Rows()(0), "txtIssueQty").Clear()
+        App.Field(app.Rows()(0), "txtIssueQty").SendKeys("0")
         Save()
         Assert.Equal("Issue quantity must be greater than 0", app.Message())
     End Sub
