@@ -46,6 +46,18 @@ Public Class FindRequisitionTests
     End Sub
 
     <Fact>
+    Public Sub AmountIsAtPurchaseRateWhenTheStoreSaysSo()
+        AddStore(app, "A2", amountOn:="P")
+        AddItem(app, "A2A", "Rate Item")
+        AddBatch(app, "A2", "A2A", "A2-1", 100, 50, 9, rate:=1.5D)
+        AddRequisition(app, "A2R1", "000026", "A2", "A2A", 10)
+        app.OpenPage("U2", "User Two", "A2", "?Req_No=000026")
+
+        Assert.Equal("10", app.Find("#lbltotissue").Text)
+        Assert.Equal("15.00", app.Find("#lblamount").Text)
+    End Sub
+
+    <Fact>
     Public Sub SearchWarnsInsteadOfListing()
         AddStore(app, "W2")
         AddItem(app, "W2A", "Warn Item")
