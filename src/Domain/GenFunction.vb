@@ -20,6 +20,7 @@ Namespace Cylaza.Mediware.CAS.Domain
             For Each key As String In New String() {"UserCode", "UserName", "HoCode", "StoreCounter"}
                 If context.Session(key) Is Nothing Then
                     context.Response.Redirect(ConfigurationManager.AppSettings("SignInUrl") & "?ReturnUrl=" & HttpUtility.UrlEncode(context.Request.RawUrl))
+                    Return
                 End If
             Next
         End Sub
