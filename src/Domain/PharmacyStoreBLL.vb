@@ -13,6 +13,9 @@ Namespace Cylaza.Mediware.CAS.Domain
     ''' </summary>
     Public Class PharmacyStoreBLL
 
+        ''' <summary>The issue number the store's next issue gets: shown before saving, given on saving.</summary>
+        Private Const NextIssueNoSql As String = "SELECT COALESCE(MAX(SI_NO), 0) + 1 FROM STORE_ISSUE WHERE ST_CODE=@p0"
+
         Private Const StoreParamsSql As String = "SELECT PSC_EXCESSQTY, PSC_STREQFULL, PSC_SIAMT, PSC_BATCHSELECTION, PSN_GRNQTYDECIMAL FROM STORE_COUNTER WHERE ST_CODE=@p0"
 
         ''' <summary>
@@ -61,7 +64,7 @@ Namespace Cylaza.Mediware.CAS.Domain
 
         ''' <summary>The issue number that the store's next saved issue gets.</summary>
         Public Function SelectSlNo(ByVal storeCounter As String) As Long
-            Return CLng(Db.Query("SELECT COALESCE(MAX(SI_NO), 0) + 1 FROM STORE_ISSUE WHERE ST_CODE=@p0", storeCounter).Rows(0)(0))
+            Return CLng(Db.Query(NextIssueNoSql, storeCounter).Rows(0)(0))
         End Function
 
         ''' <summary>The requisition raised on the store with the number; reqSerial, when given, narrows it.</summary>
@@ -145,7 +148,7 @@ Namespace Cylaza.Mediware.CAS.Domain
                 Using tx As MySqlTransaction = con.BeginTransaction()
                     Try
                         Db.Command(con, tx, "SELECT ST_CODE FROM STORE_COUNTER WHERE ST_CODE=@p0 FOR UPDATE", master.ST_CODE).ExecuteScalar()
-                        Dim siNo As Long = CLng(Db.Command(con, tx, "SELECT COALESCE(MAX(SI_NO), 0) + 1 FROM STORE_ISSUE WHERE ST_CODE=@p0", master.ST_CODE).ExecuteScalar())
+                        Dim siNo As Long = CLng(Db.Command(con, tx, NextIssueNoSql, master.ST_CODE).ExecuteScalar())
                         Dim insert As MySqlCommand = Db.Command(con, tx,
                             "INSERT INTO STORE_ISSUE (SI_NO, ST_CODE, SRC_SLNO, OU_CODE, MH_CODE, SID_DATE, SIC_ISSUEDBY, SIC_RECVDBY, SIC_MANINNO, SIN_AMOUNT, SIC_DESTMHCODE, SIC_USERCODE, SIC_MARK)" &
                             " VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, NULLIF(@p10, ''), @p11, @p12)",
