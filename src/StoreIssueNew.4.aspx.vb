@@ -73,7 +73,7 @@ Partial Class PharmacyStore_StoreIssueNew
                             drItems("PREVQTY") = CDbl(CType(RptItemDetails.Items(i).FindControl("hidprevqty"), HtmlInputHidden).Value)
                             drItems("BALQTY") = CDbl(CType(RptItemDetails.Items(i).FindControl("hidbalqty"), HtmlInputHidden).Value)
                             drItems("SRC_UOMTYPE") = CType(RptItemDetails.Items(i).FindControl("hdnUnit"), HtmlInputHidden).Value
-                            drItems("SRN_UOMQTY") = CDbl(CType(RptItemDetails.Items(i).FindControl("txtIssueQty"), HtmlInputText).Value)
+                            drItems("SRN_UOMQTY") = Val(CType(RptItemDetails.Items(i).FindControl("txtIssueQty"), HtmlInputText).Value)
                             dtItems.Rows.Add(drItems)
                         Next
 
@@ -276,6 +276,8 @@ Partial Class PharmacyStore_StoreIssueNew
                 dr = dtBatchdetails.Select("IT_CODE='" & ItCode & "'")
                 If dr.Count > 0 Then
                     dtBatchdetails = dr.CopyToDataTable()
+                Else
+                    dtBatchdetails = dtBatchdetails.Clone()
                 End If
 
             End If

@@ -105,6 +105,16 @@ Public Class SaveDeletePrintTests
     End Sub
 
     <Fact>
+    Public Sub SaveLeavesOutARowWithAnEmptyQuantity()
+        OpenRequisition("E7", "U7E")
+        App.Field(app.Rows()(1), "txtIssueQty").Clear()
+        Save()
+        Assert.Equal("Data Saved Successfully", app.Message())
+        Assert.Equal(0D, Stock("E7", "E7-EARLY"))
+        Assert.Equal(300D, Stock("E7", "E7-LATE"))
+    End Sub
+
+    <Fact>
     Public Sub SingleRowWithoutQuantityIsRefused()
         AddStore(app, "Z7")
         AddItem(app, "Z7I", "Item Z7")
