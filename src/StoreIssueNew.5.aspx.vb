@@ -257,6 +257,7 @@ Partial Class PharmacyStore_StoreIssueNew
             Dim DataItems = RptItemDetails.DataSource
             For i = 0 To RptItemDetails.Items.Count - 1
                 With RptItemDetails
+                    itmVal = 0
                     TotIssueQty = TotIssueQty + Val(CType(.Items(i).FindControl("txtIssueQty"), HtmlInputText).Value)
                     Select Case AmountOn
                         Case "M"
@@ -281,6 +282,7 @@ Partial Class PharmacyStore_StoreIssueNew
         Catch ex As Exception
             _genFun.AddToLogFile("Method : " & GetCurrentMethod().Name & " , " & "Exception: " & ex.Message & " Exception Path : " & Current.Request.RawUrl, ex, "", "")
             _genFun.RunScript(Me, "pageHeight();SetQuantity('Y');", True)
+            _genFun.RunScript(Me, "ShowError('Error','Failed To Load Data');", True)
         End Try
     End Sub
 

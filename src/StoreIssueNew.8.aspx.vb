@@ -119,6 +119,8 @@ Partial Class PharmacyStore_StoreIssueNew
 
                 If CType(RptItemDetails.Items(i).FindControl("hidItCode"), HtmlInputHidden).Value.Trim() = vITcode And vBatchNO.Trim() = vSelBatch.Trim() Then
                     l_Index = i
+                    vIssTotal = 0
+                    vBatchSelected = False
                     ' Runs to Length - 2 because the final split piece is empty. If hdnstrval is
                     ' empty the loop never runs, and the matched line gets no rows.
                     For i1 = 0 To Arr.Length - 2
@@ -197,6 +199,7 @@ Partial Class PharmacyStore_StoreIssueNew
                         ' earlier batch has met the balance, this batch and all later ones are
                         ' dropped.
                         If vBatchSelected Then
+                            l_Index = l_Index - 1
                             Exit For
                         End If
                         ' Only an exact match with the balance stops further batches; a total that
@@ -369,6 +372,7 @@ Partial Class PharmacyStore_StoreIssueNew
             vMrpRate = 0
             Dim vAmountRate As Object = RptItemDetails.DataSource
             For i = 0 To RptItemDetails.Items.Count - 1
+                vMrpRate = 0
                 ' Val returns 0 for blank or non-numeric text, so such rows add nothing.
                 tot_Issue = tot_Issue + Val(CType(RptItemDetails.Items(i).FindControl("txtNoQty"), HtmlInputText).Value)
 

@@ -109,9 +109,9 @@ Partial Class PharmacyStore_StoreIssueNew
                     ' ITN_QTY is rounded to intQtyDec places before it is converted to the issue
                     ' unit.
                     ItemAvlPackqty = FormatNumber(itemrow.Item("ITN_QTY"), intQtyDec, TriState.UseDefault, TriState.UseDefault, TriState.False)
-                    ' This tests the first row for every row. A blank batch number there gives one
-                    ' No Data Found row per batch and no selectable rows.
-                    If hf.Rows(0).Item("ITC_BATCHNO") = "" Then
+                    ' A row with a blank batch number gives a No Data Found row and is not
+                    ' selectable.
+                    If itemrow.Item("ITC_BATCHNO") = "" Then
                         sbstock.AppendLine("<tr class= 'trclass' style='cursor: default;'>")
                         sbstock.AppendLine("<td colspan='7' style='text-align:center;font-weight: bold;'>No Data Found</td>")
                         sbstock.AppendLine("</td>")
@@ -120,9 +120,9 @@ Partial Class PharmacyStore_StoreIssueNew
                     Else
                         sbstock.AppendLine("<tr class= 'trclass'>")
                         sbstock.AppendLine("<td style='text-align:center'><input type='checkbox' class='chkselect' id='chkselect_" & i & "'/></td>")
-                        ' i advances only on rows that are rendered, and here either all rows
-                        ' render or none do. So hf.Rows(i - 1) is the same row as itemrow.
-                        If hf.Rows(i - 1)("MCC_BATCHRQD") = "N" Then
+                        ' i advances only on rows that are rendered, so it numbers the
+                        ' selectable rows.
+                        If itemrow("MCC_BATCHRQD") = "N" Then
                             ' When batches are not required, the batch and expiry cells are left
                             ' blank. The hidden fields below still carry both values.
                             sbstock.AppendLine("<td style='text-align:left'></td>")
