@@ -145,7 +145,7 @@ Partial Class PharmacyStore_StoreIssueNew
                                     RptItemDetails.DataSource = dt_ItemDet.Select("IT_CODE in ('" & hdnItCodes.Value.Replace(",", "','") & "')", "ITC_DESC")
                                     RptItemDetails.DataBind()
                                     divpendingAlert.InnerHtml = "Showing items " & dt_ItemDet.Select("IT_CODE in ('" & hdnItCodes.Value.Replace(",", "','") & "')", "ITC_DESC").Count & " of " & reqcount
-                                    If reqcount > maxitems Then
+                                    If reqcount > maxitems And maxitems > 0 Then
                                         gen.RunScript(Me, "$('#divPageNo').show();", True)
                                     End If
                                 Else
@@ -225,8 +225,10 @@ Partial Class PharmacyStore_StoreIssueNew
                             Next
                             lbltotissue.InnerText = FormatNumber(qty, NoDecimal, TriState.UseDefault, TriState.UseDefault, TriState.False)
                             lblamount.InnerText = FormatNumber(amt, HonDecimal, TriState.UseDefault, TriState.UseDefault, TriState.False)
-                            lblQtyinBox.InnerText = FormatNumber(CDbl(dt_ItemDet.Rows(0).Item("ITN_PACK")), NoDecimal, TriState.UseDefault, TriState.UseDefault, TriState.False)
-                            lblQtyinPack.InnerText = FormatNumber(CDbl(dt_ItemDet.Rows(0).Item("ITN_STRIP")), NoDecimal, TriState.UseDefault, TriState.UseDefault, TriState.False)
+                            If dt_ItemDet.Rows.Count > 0 Then
+                                lblQtyinBox.InnerText = FormatNumber(CDbl(dt_ItemDet.Rows(0).Item("ITN_PACK")), NoDecimal, TriState.UseDefault, TriState.UseDefault, TriState.False)
+                                lblQtyinPack.InnerText = FormatNumber(CDbl(dt_ItemDet.Rows(0).Item("ITN_STRIP")), NoDecimal, TriState.UseDefault, TriState.UseDefault, TriState.False)
+                            End If
 
                         ' In this mode the repeater gets one placeholder row per item with no
                         ' batch chosen. The full batch rows are kept in ViewState("Batchtable")
@@ -303,7 +305,7 @@ Partial Class PharmacyStore_StoreIssueNew
                                     divpendingAlert.InnerHtml = "Showing items " & dt_ItemBat.Select("IT_CODE in ('" & hdnItCodes.Value.Replace(",", "','") & "')", "ITC_DESC").Count & " of " & reqcount
                                     ViewState("Batchtable") = dt_ItemBat
                                 End If
-                                If reqcount > maxitems Then
+                                If reqcount > maxitems And maxitems > 0 Then
                                     gen.RunScript(Me, "$('#divPageNo').show();", True)
                                 End If
                             Else
@@ -510,10 +512,11 @@ Partial Class PharmacyStore_StoreIssueNew
             hdnPageSekected.Value = "N"
             hdnItCodes.Value = ""
         Catch ex As Exception
-            ' On an exception the hidden page and item selections are not reset, and the page only
-            ' gets its height and quantity script.
+            ' On an exception the hidden page and item selections are not reset, and the page gets
+            ' its height and quantity script and an error message.
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , " & "Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
             _genFun.RunScript(Me, "pageHeight();SetQuantity('Y');", True)
+            _genFun.RunScript(Me, "ShowError('Error','Failed To Load Data');", True)
         End Try
 
     End Sub

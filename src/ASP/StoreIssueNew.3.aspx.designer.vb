@@ -265,7 +265,7 @@ Partial Public Class pharmacystore_storeissuenew_aspx
         Dim Container As System.Web.UI.WebControls.RepeaterItem
         Dim target As System.Web.UI.HtmlControls.HtmlInputHidden = CType(sender,System.Web.UI.HtmlControls.HtmlInputHidden)
         Container = CType(target.BindingContainer,System.Web.UI.WebControls.RepeaterItem)
-        target.Value = System.Convert.ToString(If((IsDBNull(Container.DataItem("ITN_QTY")) = False), FormatNumber(Val(Container.DataItem("SRN_ISSUOMQTY").ToString), NoDecimal, , , False), "0"), System.Globalization.CultureInfo.CurrentCulture)
+        target.Value = System.Convert.ToString(If((IsDBNull(Container.DataItem("SRN_ISSUOMQTY")) = False), FormatNumber(Val(Container.DataItem("SRN_ISSUOMQTY").ToString), NoDecimal, , , False), "0"), System.Globalization.CultureInfo.CurrentCulture)
         
     End Sub
     
