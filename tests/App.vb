@@ -102,6 +102,11 @@ Public Class App
         Loop
     End Sub
 
+    ''' <summary>Clicks the button with the text in the open dialog's button pane.</summary>
+    Public Sub ClickDialogButton(text As String)
+        Driver.FindElements(By.CssSelector(".ui-dialog-buttonpane button")).First(Function(b) b.Text = text).Click()
+    End Sub
+
     ''' <summary>The message the page's ShowError shows, once one shows.</summary>
     Public Function Message() As String
         WaitUntil(Function() Find("#divMessage").Displayed)

@@ -101,7 +101,7 @@ Public Class BatchAndQuantityTests
         Assert.True(ticks.All(Function(t) t.Selected))
         Assert.Equal({"10", "2", "0", "50"}, {"#lblQtyinPack", "#lblQtyinBox", "#lblPrevissQty", "#lblBalQty"}.Select(Function(id) app.Find(id).Text).ToArray())
 
-        app.Driver.FindElements(By.CssSelector(".ui-dialog-buttonpane button")).First(Function(b) b.Text = "OK").Click()
+        app.ClickDialogButton("OK")
         app.WaitUntil(Function() app.Rows().Count = 2)
 
         Assert.Equal({"D5-EARLY", "D5-LATE"}, app.Rows().Select(Function(r) App.Value(r, "hidBatchNo")).ToArray())
@@ -121,7 +121,7 @@ Public Class BatchAndQuantityTests
         TypeQuantity(app.Rows()(1), "N", "4")
         TypeQuantity(app.Rows()(0), "N", "10", enter:=True)
         app.WaitUntil(Function() app.Find("#divBatchDialog").Displayed)
-        app.Driver.FindElements(By.CssSelector(".ui-dialog-buttonpane button")).First(Function(b) b.Text = "OK").Click()
+        app.ClickDialogButton("OK")
         app.WaitUntil(Function() App.Value(app.Rows()(0), "hidBatchNo") = "R5-A")
 
         Assert.Equal("20.00", app.Find("#lblamount").Text)

@@ -58,7 +58,7 @@ Public Class SaveDeletePrintTests
         app.Find("#btSave").Click()
         app.WaitUntil(Function() app.Find("#txtremarks").Displayed)
         app.Find("#txtremarks").SendKeys("Wrong ward")
-        app.Driver.FindElements(By.CssSelector(".ui-dialog-buttonpane button")).First(Function(b) b.Text = "OK").Click()
+        app.ClickDialogButton("OK")
 
         Assert.Equal("Data Deleted Successfully", app.Message())
         app.WaitUntil(Function() app.Driver.FindElements(By.Id("divCancel")).Count = 1)
@@ -150,7 +150,7 @@ Public Class SaveDeletePrintTests
         app.Find("#btnDelivery").Click()
         app.WaitUntil(Function() app.Find("#divDeliveryChallan").Displayed)
         Assert.Equal(1L, CLng(app.Js("return window.printed")))
-        app.Driver.FindElements(By.CssSelector(".ui-dialog-buttonpane button")).First(Function(b) b.Text = "Yes").Click()
+        app.ClickDialogButton("Yes")
         Assert.Equal(2L, CLng(app.Js("return window.printed")))
 
         app.Find("#CloseButton").Click()
