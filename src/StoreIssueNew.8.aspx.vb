@@ -369,7 +369,6 @@ Partial Class PharmacyStore_StoreIssueNew
 
             Dim tot_Issue As Integer = 0
             Dim tot_TotAmt As Double = 0
-            vMrpRate = 0
             Dim vAmountRate As Object = RptItemDetails.DataSource
             For i = 0 To RptItemDetails.Items.Count - 1
                 vMrpRate = 0
