@@ -15,12 +15,8 @@ Partial Class PharmacyStore_StoreIssueNew
     ''' </summary>
     <System.Web.Services.WebMethod()> _
     Public Shared Function GetRateAndStock(ByVal itemcode As String, ByVal altCode As String, ByVal Curval As String, ByVal reqqty As String, ByVal hidSrcslno As String, ByVal sesCode As String, ByVal approvetype As String, ByVal oucode As String, ByVal issunittype As String, ByVal batchselection As String) As String
-        Dim strreturn As String = ""
-        Dim dtStock As New DataTable
         Dim sbstock As New StringBuilder
-        Dim CrateVal As String = ""
         Dim objgen As New GenFunction
-        Dim DrItem As DataRow
         Dim intDec As Integer
         Dim dtDec As DataTable
         Dim intdecval As Integer
@@ -38,77 +34,45 @@ Partial Class PharmacyStore_StoreIssueNew
             intQtyDec = Val(dtStoreParams.Rows(0)("PSN_GRNQTYDECIMAL"))
         End If
         Try
-            Dim itemCodeQnty As String
-            Dim itemBatchNo As String
-            Dim itemExpDate As String
-            Dim itemSellingRate As String
-            Dim itemMRP As String
-            Dim itemRack As String
-            Dim itemAvlQty As String
-            Dim ItemAvlQtyno As Integer
+            Dim ItemBoxQty As Integer
             Dim itemrow As DataRow
             Dim itemArray As DataRow()
-            Dim hf As DataTable
-            Dim totalQty As String
-            Dim Qnty As String
-            Dim ItemAvlPackqty As Double
+            Dim dtBatches As DataTable
+            Dim ItemAvlQty As Double
             Dim ItemStrip As Integer
-            Dim Quantypack As Integer
-            Dim stock As Boolean
-            Dim itemSUcode As String
-            Dim itemdocno As String
-            Dim itemdocdate As String
-            Dim itemdoctype As String
-            Dim mrptype As String
-            Dim itmQty As Double
-            Dim Cdtime As String
             Dim currentQty As Double
-            Dim txcode As String
-            Dim objItemWiseSearchBLL As New ItemWiseSearchBLL
-            Dim slno As Integer
-            Dim itemBarcode As String
-            Dim itemManBarcode As String
-            Dim itemCdStockunitrate As String
-
-            stock = False
 
             sbstock.AppendLine("<div style='overflow-y:auto;max-height:122px;'>")
             sbstock.AppendLine("<table  cellspacing='0' border='1px' style='border-top:none;width:100%;border: none;' id='TblAutocomplte'>")
             sbstock.AppendLine("<tr style='cursor: default;'><td style='text-align:center'><b>Select</b></td><td style='text-align:left'><b>Batch#</b></td><td style='text-align:left'><b>Exp. Date</b></td><td style='text-align:right'><b>Qty</b></td><td style='text-align:right'><b>Qty(No.)</b></td><td style='text-align:right'><b>Selling Rate</b></td><td style='text-align:left'><b>Rack</b></td></tr>")
-            itemCodeQnty = itemcode
-            totalQty = altCode
-            itemAvlQty = Curval
-            Qnty = reqqty
-            slno = 0
-            Quantypack = 0
 
             ' A non-empty altCode lists batches of the alternate item. Otherwise it lists the
             ' request's batches, narrowed to this item code.
-            If totalQty <> "" Then
-                hf = New PharmacyStoreBLL().GetAlterItemsBatches(hidSrcslno, sesCode.ToString().Trim(), approvetype, oucode, itemCodeQnty, totalQty)
+            If altCode <> "" Then
+                dtBatches = New PharmacyStoreBLL().GetAlterItemsBatches(hidSrcslno, sesCode.ToString().Trim(), approvetype, oucode, itemcode, altCode)
             Else
-                Dim dtbatch As DataTable = New PharmacyStoreBLL().GetRequestItemsBatches(hidSrcslno, sesCode.ToString().Trim(), approvetype, oucode, itemCodeQnty, "")
+                Dim dtbatch As DataTable = New PharmacyStoreBLL().GetRequestItemsBatches(hidSrcslno, sesCode.ToString().Trim(), approvetype, oucode, itemcode, "")
                 ' Makes the IT_CODE filter match case exactly, so codes that differ only in case
                 ' are not mixed.
                 dtbatch.CaseSensitive = True
                 ' Doubling single quotes keeps a quote in the item code from ending the filter's
                 ' string literal.
-                itemArray = dtbatch.Select("IT_CODE='" & Replace(itemCodeQnty, "'", "''") & "'")
-                ' With no matching rows, hf stays Nothing and the single No Data Found row below
-                ' is rendered.
+                itemArray = dtbatch.Select("IT_CODE='" & Replace(itemcode, "'", "''") & "'")
+                ' With no matching rows, dtBatches stays Nothing and the single No Data Found row
+                ' below is rendered.
                 If itemArray.Count > 0 Then
-                    hf = itemArray.CopyToDataTable()
+                    dtBatches = itemArray.CopyToDataTable()
 
                 End If
             End If
-            If hf IsNot Nothing AndAlso hf.Rows.Count > 0 Then
+            If dtBatches IsNot Nothing AndAlso dtBatches.Rows.Count > 0 Then
                 Dim i As Integer = 1
-                For Each itemrow In hf.Rows
+                For Each itemrow In dtBatches.Rows
                     ItemStrip = itemrow.Item("ITN_STRIP")
-                    ItemAvlQtyno = itemrow.Item("ITN_PACK") * itemrow.Item("ITN_STRIP")
+                    ItemBoxQty = itemrow.Item("ITN_PACK") * itemrow.Item("ITN_STRIP")
                     ' ITN_QTY is rounded to intQtyDec places before it is converted to the issue
                     ' unit.
-                    ItemAvlPackqty = FormatNumber(itemrow.Item("ITN_QTY"), intQtyDec, TriState.UseDefault, TriState.UseDefault, TriState.False)
+                    ItemAvlQty = FormatNumber(itemrow.Item("ITN_QTY"), intQtyDec, TriState.UseDefault, TriState.UseDefault, TriState.False)
                     ' A row with a blank batch number gives a No Data Found row and is not
                     ' selectable.
                     If itemrow.Item("ITC_BATCHNO") = "" Then
@@ -136,14 +100,13 @@ Partial Class PharmacyStore_StoreIssueNew
                         ' for "N". The division is Double, so a zero pack or strip yields Infinity
                         ' or NaN, not an exception.
                         If issunittype = "B" Then
-                            currentQty = ItemAvlPackqty / ItemAvlQtyno
+                            currentQty = ItemAvlQty / ItemBoxQty
                         ElseIf issunittype = "P" Then
-                            currentQty = ItemAvlPackqty / ItemStrip
+                            currentQty = ItemAvlQty / ItemStrip
                         ElseIf issunittype = "N" Then
-                            currentQty = ItemAvlPackqty
+                            currentQty = ItemAvlQty
                         End If
-                        itmQty = currentQty
-                        sbstock.AppendLine("<td style='text-align:right;'>" & itmQty & "</td>")
+                        sbstock.AppendLine("<td style='text-align:right;'>" & currentQty & "</td>")
                         ' The Qty(No.) column shows ITN_QTY without unit conversion.
                         sbstock.AppendLine("<td style='text-align:right;'>" & FormatNumber(itemrow.Item("ITN_QTY"), intQtyDec, TriState.UseDefault, TriState.UseDefault, TriState.False) & "</td>")
                         sbstock.AppendLine("<td style='text-align:right;'>" & FormatNumber(itemrow.Item("ITN_MRP"), intDec, TriState.UseDefault, TriState.UseDefault, TriState.False) & "</td>")
@@ -176,8 +139,8 @@ Partial Class PharmacyStore_StoreIssueNew
                         sbstock.AppendLine("<input type='hidden' id='hidAliasName' value='" & HttpUtility.HtmlEncode(Convert.ToString(itemrow.Item("ITC_ALIAS"))) & "'/>")
                         ' Both hidden quantities carry the converted quantity in the issue unit,
                         ' not the raw ITN_QTY.
-                        sbstock.AppendLine("<input type='hidden' id='hiduomtypeqty' value='" & itmQty & "'/>")
-                        sbstock.AppendLine("<input type='hidden' id='hidbatchsetqty' value='" & itmQty & "'/>")
+                        sbstock.AppendLine("<input type='hidden' id='hiduomtypeqty' value='" & currentQty & "'/>")
+                        sbstock.AppendLine("<input type='hidden' id='hidbatchsetqty' value='" & currentQty & "'/>")
                         sbstock.AppendLine("")
                         sbstock.AppendLine("</td>")
                         sbstock.AppendLine("</tr>")
@@ -195,8 +158,7 @@ Partial Class PharmacyStore_StoreIssueNew
             sbstock.AppendLine("</table>")
             sbstock.AppendLine("</div>")
             sbstock.AppendLine("<div style='background-color: #f1f1f1;width:100%;height:28px;word-spacing: 10px;text-align:right'><input name='btChoose' type='button' id='btChoose' value='Choose' class='NewButton' style='width: 70px; height: 25px; margin-top: 0px;margin-right: 10px;'/><input name='btdictClose' type='button' id='btdictClose' value='Close' class='NewButton' style='width: 70px; height: 25px; margin-top: 2px;margin-right: 2px;'/></div>")
-            strreturn = sbstock.ToString()
-            Return strreturn
+            Return sbstock.ToString()
         Catch ex As Exception
             ' The log entry records the method name, the exception message and the requesting URL.
             ' The caller only receives the empty string.
