@@ -28,87 +28,82 @@ Partial Class PharmacyStore_StoreIssueNew
             Dim objrow As DataRow
             Dim expdate As Date
             Dim i, i1 As Integer
-            Dim vMrpRate As Double
+            Dim vRate As Double
             Dim vCount As Integer
-            Dim vTotal1, vTotal2 As Integer
             Dim vIssTotal As Decimal
             Dim docdt As Date
             Dim vITcode As String
-            Dim ivAddItem As String
             Dim vBatchNO As String
             Dim vBatchSelected As Boolean
             Dim strval As String
-            Dim Arr As String()
+            Dim batchEntries As String()
             Dim vSelBatch As String
-            Dim Sf_Family As String
-            Dim vSplit1() As String
+            Dim batchEntry As String
+            Dim batchFields() As String
             Dim vExpDt, vBatch, vMrp, vStrip, vQty, vSuCode, vDocNo, vDocDt, vDocType, vSlNo, vPRate As String
             Dim vPack, vTaxCode, vPurType, vMrpType, vOriginalMrp, vItem, vRackDesc, vBarCode, vManuBarCode, vAlias, vIssueQty As String
 
             ' Columns are added without a type, so each one is String and every number or date
             ' below is held as text.
-            Dim openADT As New DataTable
+            Dim tableData As New DataTable
             ' Makes the Select filter at the alternative-item check compare codes
             ' case-sensitively.
-            openADT.CaseSensitive = True
-            openADT.Columns.Add("ITD_EXPDATE")
-            openADT.Columns.Add("ITC_BATCHNO")
-            openADT.Columns.Add("ITN_MRP")
-            openADT.Columns.Add("ITN_STRIP")
-            openADT.Columns.Add("ITN_QTY")
-            openADT.Columns.Add("SU_CODE")
-            openADT.Columns.Add("ITC_DOCNO")
-            openADT.Columns.Add("ITD_DOCDT")
-            openADT.Columns.Add("ITC_DOCTYPE")
-            openADT.Columns.Add("ITC_SLNO")
-            openADT.Columns.Add("ITN_PRATE")
-            openADT.Columns.Add("ITN_PACK")
-            openADT.Columns.Add("TX_CODE")
-            openADT.Columns.Add("ITC_PURTYPE")
-            openADT.Columns.Add("ITC_MRPTYPE")
-            openADT.Columns.Add("ITN_ORIGINALMRP")
-            openADT.Columns.Add("IT_CODE")
-            openADT.Columns.Add("SRN_QTY")
-            openADT.Columns.Add("SRC_SLNO")
-            openADT.Columns.Add("SR_NO")
-            openADT.Columns.Add("SRD_DATE")
-            openADT.Columns.Add("SRC_CANCEL")
-            openADT.Columns.Add("SRN_SUPQTY")
-            openADT.Columns.Add("SRN_ORDER")
-            openADT.Columns.Add("SRN_CANQTY")
-            openADT.Columns.Add("ISS_QTY")
-            openADT.Columns.Add("ITC_DESC")
-            openADT.Columns.Add("ITN_QOH")
-            openADT.Columns.Add("RKC_DESC")
-            openADT.Columns.Add("PQOH")
-            openADT.Columns.Add("BALQTY")
-            openADT.Columns.Add("PDN_BARCODE")
-            openADT.Columns.Add("ITC_MANUBARCODE")
-            openADT.Columns.Add("BatchAdded")
-            openADT.Columns.Add("ITC_ALIAS")
-            openADT.Columns.Add("ALTITEM")
-            openADT.Columns.Add("ALTITEMQOH")
-            openADT.Columns.Add("SMC_ISSITCODE")
-            openADT.Columns.Add("SRC_UOMTYPE")
-            openADT.Columns.Add("SRN_UOMQTY")
-            openADT.Columns.Add("SRC_ISSUOMTYPE")
-            openADT.Columns.Add("SRN_ISSUOMQTY")
-            openADT.Columns.Add("MCC_BATCHRQD")
-            openADT.Columns.Add("BELOWREORDER")
+            tableData.CaseSensitive = True
+            tableData.Columns.Add("ITD_EXPDATE")
+            tableData.Columns.Add("ITC_BATCHNO")
+            tableData.Columns.Add("ITN_MRP")
+            tableData.Columns.Add("ITN_STRIP")
+            tableData.Columns.Add("ITN_QTY")
+            tableData.Columns.Add("SU_CODE")
+            tableData.Columns.Add("ITC_DOCNO")
+            tableData.Columns.Add("ITD_DOCDT")
+            tableData.Columns.Add("ITC_DOCTYPE")
+            tableData.Columns.Add("ITC_SLNO")
+            tableData.Columns.Add("ITN_PRATE")
+            tableData.Columns.Add("ITN_PACK")
+            tableData.Columns.Add("TX_CODE")
+            tableData.Columns.Add("ITC_PURTYPE")
+            tableData.Columns.Add("ITC_MRPTYPE")
+            tableData.Columns.Add("ITN_ORIGINALMRP")
+            tableData.Columns.Add("IT_CODE")
+            tableData.Columns.Add("SRN_QTY")
+            tableData.Columns.Add("SRC_SLNO")
+            tableData.Columns.Add("SR_NO")
+            tableData.Columns.Add("SRD_DATE")
+            tableData.Columns.Add("SRC_CANCEL")
+            tableData.Columns.Add("SRN_SUPQTY")
+            tableData.Columns.Add("SRN_ORDER")
+            tableData.Columns.Add("SRN_CANQTY")
+            tableData.Columns.Add("ISS_QTY")
+            tableData.Columns.Add("ITC_DESC")
+            tableData.Columns.Add("ITN_QOH")
+            tableData.Columns.Add("RKC_DESC")
+            tableData.Columns.Add("PQOH")
+            tableData.Columns.Add("BALQTY")
+            tableData.Columns.Add("PDN_BARCODE")
+            tableData.Columns.Add("ITC_MANUBARCODE")
+            tableData.Columns.Add("BatchAdded")
+            tableData.Columns.Add("ITC_ALIAS")
+            tableData.Columns.Add("ALTITEM")
+            tableData.Columns.Add("ALTITEMQOH")
+            tableData.Columns.Add("SMC_ISSITCODE")
+            tableData.Columns.Add("SRC_UOMTYPE")
+            tableData.Columns.Add("SRN_UOMQTY")
+            tableData.Columns.Add("SRC_ISSUOMTYPE")
+            tableData.Columns.Add("SRN_ISSUOMQTY")
+            tableData.Columns.Add("MCC_BATCHRQD")
+            tableData.Columns.Add("BELOWREORDER")
             vITcode = hidSelItCode.Value
-            vTotal1 = 0
-            vTotal2 = 0
             vIssTotal = 0
             vBatchSelected = False
             Dim l_Index As Integer = 0
             strval = hdnstrval.Value
             ' Each picked batch arrives as one '|'-terminated entry. The piece after the last '|'
             ' is skipped by the loop bound below.
-            Arr = strval.Split(CChar("|"))
+            batchEntries = strval.Split(CChar("|"))
             vSelBatch = hdnSelBatchno.Value
             vBatchNO = ""
             For i = 0 To RptItemDetails.Items.Count - 1
-                ivAddItem = CType(RptItemDetails.Items(i).FindControl("hidItCode"), HtmlInputHidden).Value.Trim()
                 vBatchNO = CType(RptItemDetails.Items(i).FindControl("hidBatchNo"), HtmlInputHidden).Value.Trim()
 
                 ' With no batch selected, the line's own batch number is ignored, so every line
@@ -123,19 +118,19 @@ Partial Class PharmacyStore_StoreIssueNew
                     vBatchSelected = False
                     ' Runs to Length - 2 because the final split piece is empty. If hdnstrval is
                     ' empty the loop never runs, and the matched line gets no rows.
-                    For i1 = 0 To Arr.Length - 2
+                    For i1 = 0 To batchEntries.Length - 2
                         ' Moves past the matched line once per batch, so focus later starts after
                         ' the new batch rows.
                         l_Index = l_Index + 1
-                        Sf_Family = Arr(i1)
+                        batchEntry = batchEntries(i1)
                         ' Each entry must yield at least 22 fields (indices 0 to 21). Fewer fields
                         ' throw and end in the Catch block.
-                        vSplit1 = Regex.Split(Sf_Family, ",#@,")
+                        batchFields = Regex.Split(batchEntry, ",#@,")
                         If CType(RptItemDetails.Items(i).FindControl("hidaltitcode"), HtmlInputHidden).Value <> "" Then
-                            ' Rows already in openADT come only from earlier lines and earlier
+                            ' Rows already in tableData come only from earlier lines and earlier
                             ' batches of this line. Those batches share IT_CODE and are excluded,
                             ' so only another item issuing the same alternative counts.
-                            vCount = openADT.Select("SMC_ISSITCODE='" & EscapeFilterValue(CType(RptItemDetails.Items(i).FindControl("hidaltitcode"), HtmlInputHidden).Value) & "' AND IT_CODE<>'" & EscapeFilterValue(CType(RptItemDetails.Items(i).FindControl("hidItCode"), HtmlInputHidden).Value) & "'").Count()
+                            vCount = tableData.Select("SMC_ISSITCODE='" & EscapeFilterValue(CType(RptItemDetails.Items(i).FindControl("hidaltitcode"), HtmlInputHidden).Value) & "' AND IT_CODE<>'" & EscapeFilterValue(CType(RptItemDetails.Items(i).FindControl("hidItCode"), HtmlInputHidden).Value) & "'").Count()
                             If vCount > 0 Then
                                 ' Leaves without rebinding or saving view state, so the grid keeps
                                 ' its posted state until the alternative item is changed.
@@ -148,53 +143,53 @@ Partial Class PharmacyStore_StoreIssueNew
                         End If
 
 
-                        objrow = openADT.NewRow()
-                        vExpDt = vSplit1(0).Trim().ToString()
-                        vBatch = vSplit1(1).Trim().ToString()
-                        vMrp = vSplit1(2).Trim().ToString()
-                        vStrip = vSplit1(3).Trim().ToString()
-                        vQty = vSplit1(4).Trim().ToString()
-                        vSuCode = vSplit1(5).Trim().ToString()
-                        vDocNo = vSplit1(6).Trim().ToString()
-                        vDocDt = vSplit1(7).Trim().ToString()
-                        vDocType = vSplit1(8).Trim().ToString()
-                        vSlNo = vSplit1(9).Trim().ToString()
-                        vPRate = vSplit1(10).Trim().ToString()
-                        vPack = vSplit1(11).Trim().ToString()
-                        vTaxCode = vSplit1(12).Trim().ToString()
-                        vPurType = vSplit1(13).Trim().ToString()
-                        vMrpType = vSplit1(14).Trim().ToString()
-                        vOriginalMrp = vSplit1(15).Trim().ToString()
-                        vItem = vSplit1(16).Trim().ToString()
-                        vRackDesc = vSplit1(17).Trim().ToString()
-                        vBarCode = vSplit1(18).Trim().ToString()
-                        vManuBarCode = vSplit1(19).Trim().ToString()
-                        vAlias = vSplit1(20).Trim().ToString()
-                        vIssueQty = vSplit1(21).Trim().ToString()
+                        objrow = tableData.NewRow()
+                        vExpDt = batchFields(0).Trim()
+                        vBatch = batchFields(1).Trim()
+                        vMrp = batchFields(2).Trim()
+                        vStrip = batchFields(3).Trim()
+                        vQty = batchFields(4).Trim()
+                        vSuCode = batchFields(5).Trim()
+                        vDocNo = batchFields(6).Trim()
+                        vDocDt = batchFields(7).Trim()
+                        vDocType = batchFields(8).Trim()
+                        vSlNo = batchFields(9).Trim()
+                        vPRate = batchFields(10).Trim()
+                        vPack = batchFields(11).Trim()
+                        vTaxCode = batchFields(12).Trim()
+                        vPurType = batchFields(13).Trim()
+                        vMrpType = batchFields(14).Trim()
+                        vOriginalMrp = batchFields(15).Trim()
+                        vItem = batchFields(16).Trim()
+                        vRackDesc = batchFields(17).Trim()
+                        vBarCode = batchFields(18).Trim()
+                        vManuBarCode = batchFields(19).Trim()
+                        vAlias = batchFields(20).Trim()
+                        vIssueQty = batchFields(21).Trim()
 
                         _genFun.ConvertToDate(vExpDt, expdate, "dd/MM/yyyy")
                         _genFun.ConvertToDate(vDocDt, docdt, "dd/MM/yyyy")
                         Dim vBalQty As String
                         vBalQty = CType(RptItemDetails.Items(i).FindControl("hidbalqty"), HtmlInputHidden).Value.Trim()
-                        Dim vPur As String
-                        vPur = CType(RptItemDetails.Items(i).FindControl("hdnUnit"), HtmlInputHidden).Value.Trim()
-                        Dim vpurrate As Integer = 0
+                        Dim vUnit As String
+                        vUnit = CType(RptItemDetails.Items(i).FindControl("hdnUnit"), HtmlInputHidden).Value.Trim()
+                        Dim vBaseQty As Integer = 0
                         ' Converts the issued quantity in the chosen unit to base units. For
                         ' example, issue 2 with pack 10 and strip 15 gives 2 * (10 * 15) = 300 for
                         ' "B", 2 * 15 = 30 for "P", and 2 for "N". Any other unit leaves 0. The
                         ' string operands are converted implicitly; non-numeric text throws, and
                         ' the result is rounded to Integer.
-                        If vPur = "B" Then
-                            vpurrate = vIssueQty * (vPack * vStrip)
-                        ElseIf vPur = "P" Then
-                            vpurrate = vIssueQty * (vStrip)
-                        ElseIf vPur = "N" Then
-                            vpurrate = vIssueQty
+                        If vUnit = "B" Then
+                            vBaseQty = vIssueQty * (vPack * vStrip)
+                        ElseIf vUnit = "P" Then
+                            vBaseQty = vIssueQty * (vStrip)
+                        ElseIf vUnit = "N" Then
+                            vBaseQty = vIssueQty
                         End If
 
                         ' Running base-unit total across this line's batches, compared against the
                         ' line's balance quantity.
-                        vIssTotal = vIssTotal + vpurrate
+                        vIssTotal = vIssTotal + vBaseQty
                         ' Checked after adding to the total but before adding a row. Once an
                         ' earlier batch has met the balance, this batch and all later ones are
                         ' dropped.
@@ -237,7 +232,7 @@ Partial Class PharmacyStore_StoreIssueNew
                         objrow("SRN_CANQTY") = 0
                         ' ISS_QTY holds the converted base-unit quantity, while SRN_ISSUOMQTY
                         ' keeps the quantity as entered in the chosen unit.
-                        objrow("ISS_QTY") = vpurrate
+                        objrow("ISS_QTY") = vBaseQty
                         objrow("ITC_DESC") = CType(RptItemDetails.Items(i).FindControl("hiditcDesc"), HtmlInputHidden).Value.Trim()
                         objrow("ITN_QOH") = CType(RptItemDetails.Items(i).FindControl("hidQoh"), HtmlInputHidden).Value.Trim()
                         objrow("RKC_DESC") = vRackDesc
@@ -264,12 +259,12 @@ Partial Class PharmacyStore_StoreIssueNew
                             objrow("MCC_BATCHRQD") = CType(RptItemDetails.Items(i).FindControl("hiditembatchrqd"), HtmlInputHidden).Value
                         End If
                         objrow("BELOWREORDER") = CType(RptItemDetails.Items(i).FindControl("hdnBelowreOrder"), HtmlInputHidden).Value
-                        openADT.Rows.Add(objrow)
+                        tableData.Rows.Add(objrow)
                     Next
 
                 Else
 
-                    objrow = openADT.NewRow()
+                    objrow = tableData.NewRow()
 
                     ' Blank hidden dates, rates and quantities become DBNull rather than empty
                     ' text.
@@ -356,22 +351,21 @@ Partial Class PharmacyStore_StoreIssueNew
                         objrow("MCC_BATCHRQD") = CType(RptItemDetails.Items(i).FindControl("hiditembatchrqd"), HtmlInputHidden).Value
                     End If
                     objrow("BELOWREORDER") = CType(RptItemDetails.Items(i).FindControl("hdnBelowReOrder"), HtmlInputHidden).Value
-                    openADT.Rows.Add(objrow)
+                    tableData.Rows.Add(objrow)
                 End If
             Next
 
 
             ' Rebinding recreates the repeater items, so the totals and unit selection below read
             ' from the new rows.
-            RptItemDetails.DataSource = openADT
+            RptItemDetails.DataSource = tableData
             RptItemDetails.DataBind()
 
 
             Dim tot_Issue As Integer = 0
-            Dim tot_TotAmt As Double = 0
-            Dim vAmountRate As Object = RptItemDetails.DataSource
+            Dim tot_Amount As Double = 0
             For i = 0 To RptItemDetails.Items.Count - 1
-                vMrpRate = 0
+                vRate = 0
                 ' Val returns 0 for blank or non-numeric text, so such rows add nothing.
                 tot_Issue = tot_Issue + Val(CType(RptItemDetails.Items(i).FindControl("txtNoQty"), HtmlInputText).Value)
 
@@ -380,37 +374,36 @@ Partial Class PharmacyStore_StoreIssueNew
                 Select Case AmountOn
                     Case "M"
                         If CType(RptItemDetails.Items(i).FindControl("hidMrpRate"), HtmlInputHidden).Value.Trim().Length <> 0 Then
-                            vMrpRate = CType(RptItemDetails.Items(i).FindControl("hidMrpRate"), HtmlInputHidden).Value.Trim()
+                            vRate = CType(RptItemDetails.Items(i).FindControl("hidMrpRate"), HtmlInputHidden).Value.Trim()
                         End If
-                        tot_TotAmt = tot_TotAmt + Val(CType(RptItemDetails.Items(i).FindControl("txtNoQty"), HtmlInputText).Value) * CType(vMrpRate, Double)
+                        tot_Amount = tot_Amount + Val(CType(RptItemDetails.Items(i).FindControl("txtNoQty"), HtmlInputText).Value) * vRate
                     Case "P"
                         If CType(RptItemDetails.Items(i).FindControl("hidPurRate"), HtmlInputHidden).Value.Trim().Length <> 0 Then
-                            vMrpRate = CType(RptItemDetails.Items(i).FindControl("hidPurRate"), HtmlInputHidden).Value.Trim()
+                            vRate = CType(RptItemDetails.Items(i).FindControl("hidPurRate"), HtmlInputHidden).Value.Trim()
                         End If
-                        tot_TotAmt = tot_TotAmt + Val(CType(RptItemDetails.Items(i).FindControl("txtNoQty"), HtmlInputText).Value) * CType(vMrpRate, Double)
+                        tot_Amount = tot_Amount + Val(CType(RptItemDetails.Items(i).FindControl("txtNoQty"), HtmlInputText).Value) * vRate
                 End Select
-                Dim data1 As String = CType(RptItemDetails.Items(i).FindControl("hidMrpRate"), HtmlInputHidden).Value
-                Dim data2 As String = CType(RptItemDetails.Items(i).FindControl("hdnUnit"), HtmlInputHidden).Value
+                Dim unitType As String = CType(RptItemDetails.Items(i).FindControl("hdnUnit"), HtmlInputHidden).Value
                 ' These indices assume Sel_Unit lists its options in the order N, P, B.
-                If data2 = "N" Then
+                If unitType = "N" Then
                     CType(RptItemDetails.Items(i).FindControl("Sel_Unit"), HtmlSelect).SelectedIndex = 0
-                ElseIf data2 = "P" Then
+                ElseIf unitType = "P" Then
                     CType(RptItemDetails.Items(i).FindControl("Sel_Unit"), HtmlSelect).SelectedIndex = 1
-                ElseIf data2 = "B" Then
+                ElseIf unitType = "B" Then
                     CType(RptItemDetails.Items(i).FindControl("Sel_Unit"), HtmlSelect).SelectedIndex = 2
                 End If
             Next
 
             ' TriState.False turns off digit grouping, so totals show no thousands separators.
             lbltotissue.InnerText = FormatNumber(tot_Issue, NoDecimal, , , TriState.False)
-            lblamount.InnerText = FormatNumber(tot_TotAmt, HonDecimal, , , TriState.False)
+            lblamount.InnerText = FormatNumber(tot_Amount, HonDecimal, , , TriState.False)
             _genFun.RunScript(Me, "DisableBatchTxt();", True)
             ' The only path here that re-enables Save. The duplicate and error paths leave it as
             ' it was.
             _genFun.RunScript(Me, "pageHeight();SetQuantity('Y');$('#btSave').removeAttr('disabled');", True)
 
             ' Saved after a successful rebuild only, so view state always matches the bound grid.
-            ViewState("TableData") = openADT
+            ViewState("TableData") = tableData
             ' Focuses the first enabled issue-quantity box after the matched line. If no row
             ' follows, focus goes to Save. If every later box is disabled, nothing gets focus.
             If l_Index < RptItemDetails.Items.Count Then
