@@ -28,57 +28,57 @@ Partial Class PharmacyStore_StoreIssueNew
             Dim itd_docdt As DateTime
             Dim dr As DataRow
             Dim ItCode As String
-            Dim TotQty As Double
+            Dim TotAmount As Double
             Dim HideQty As Integer
             Dim TotIssueQty As Integer
             Dim PrevQty As Integer
             Dim AltDupCnt As Integer
-            Dim VarDt As New DataTable
-            VarDt.CaseSensitive = True
-            VarDt.Columns.Add("ITD_EXPDATE")
-            VarDt.Columns.Add("ITC_BATCHNO")
-            VarDt.Columns.Add("ITN_MRP")
-            VarDt.Columns.Add("ITN_STRIP")
-            VarDt.Columns.Add("ITN_QTY")
-            VarDt.Columns.Add("SU_CODE")
-            VarDt.Columns.Add("ITC_DOCNO")
-            VarDt.Columns.Add("ITD_DOCDT")
-            VarDt.Columns.Add("ITC_DOCTYPE")
-            VarDt.Columns.Add("ITC_SLNO")
-            VarDt.Columns.Add("ITN_PRATE")
-            VarDt.Columns.Add("ITN_PACK")
-            VarDt.Columns.Add("TX_CODE")
-            VarDt.Columns.Add("ITC_PURTYPE")
-            VarDt.Columns.Add("ITC_MRPTYPE")
-            VarDt.Columns.Add("ITN_ORIGINALMRP")
-            VarDt.Columns.Add("IT_CODE")
-            VarDt.Columns.Add("SRN_QTY")
-            VarDt.Columns.Add("SRC_SLNO")
-            VarDt.Columns.Add("SR_NO")
-            VarDt.Columns.Add("SRD_DATE")
-            VarDt.Columns.Add("SRC_CANCEL")
-            VarDt.Columns.Add("SRN_SUPQTY")
-            VarDt.Columns.Add("SRN_ORDER")
-            VarDt.Columns.Add("SRN_CANQTY")
-            VarDt.Columns.Add("ISS_QTY")
-            VarDt.Columns.Add("ITC_DESC")
-            VarDt.Columns.Add("ITN_QOH")
-            VarDt.Columns.Add("RKC_DESC")
-            VarDt.Columns.Add("PQOH")
-            VarDt.Columns.Add("BALQTY")
-            VarDt.Columns.Add("PDN_BARCODE")
-            VarDt.Columns.Add("ITC_MANUBARCODE")
-            VarDt.Columns.Add("BatchAdded")
-            VarDt.Columns.Add("ITC_ALIAS")
-            VarDt.Columns.Add("ALTITEM")
-            VarDt.Columns.Add("ALTITEMQOH")
-            VarDt.Columns.Add("SMC_ISSITCODE")
-            VarDt.Columns.Add("SRC_UOMTYPE")
-            VarDt.Columns.Add("SRN_UOMQTY")
-            VarDt.Columns.Add("SRC_ISSUOMTYPE")
-            VarDt.Columns.Add("SRN_ISSUOMQTY")
-            VarDt.Columns.Add("MCC_BATCHRQD")
-            VarDt.Columns.Add("BELOWREORDER")
+            Dim tableData As New DataTable
+            tableData.CaseSensitive = True
+            tableData.Columns.Add("ITD_EXPDATE")
+            tableData.Columns.Add("ITC_BATCHNO")
+            tableData.Columns.Add("ITN_MRP")
+            tableData.Columns.Add("ITN_STRIP")
+            tableData.Columns.Add("ITN_QTY")
+            tableData.Columns.Add("SU_CODE")
+            tableData.Columns.Add("ITC_DOCNO")
+            tableData.Columns.Add("ITD_DOCDT")
+            tableData.Columns.Add("ITC_DOCTYPE")
+            tableData.Columns.Add("ITC_SLNO")
+            tableData.Columns.Add("ITN_PRATE")
+            tableData.Columns.Add("ITN_PACK")
+            tableData.Columns.Add("TX_CODE")
+            tableData.Columns.Add("ITC_PURTYPE")
+            tableData.Columns.Add("ITC_MRPTYPE")
+            tableData.Columns.Add("ITN_ORIGINALMRP")
+            tableData.Columns.Add("IT_CODE")
+            tableData.Columns.Add("SRN_QTY")
+            tableData.Columns.Add("SRC_SLNO")
+            tableData.Columns.Add("SR_NO")
+            tableData.Columns.Add("SRD_DATE")
+            tableData.Columns.Add("SRC_CANCEL")
+            tableData.Columns.Add("SRN_SUPQTY")
+            tableData.Columns.Add("SRN_ORDER")
+            tableData.Columns.Add("SRN_CANQTY")
+            tableData.Columns.Add("ISS_QTY")
+            tableData.Columns.Add("ITC_DESC")
+            tableData.Columns.Add("ITN_QOH")
+            tableData.Columns.Add("RKC_DESC")
+            tableData.Columns.Add("PQOH")
+            tableData.Columns.Add("BALQTY")
+            tableData.Columns.Add("PDN_BARCODE")
+            tableData.Columns.Add("ITC_MANUBARCODE")
+            tableData.Columns.Add("BatchAdded")
+            tableData.Columns.Add("ITC_ALIAS")
+            tableData.Columns.Add("ALTITEM")
+            tableData.Columns.Add("ALTITEMQOH")
+            tableData.Columns.Add("SMC_ISSITCODE")
+            tableData.Columns.Add("SRC_UOMTYPE")
+            tableData.Columns.Add("SRN_UOMQTY")
+            tableData.Columns.Add("SRC_ISSUOMTYPE")
+            tableData.Columns.Add("SRN_ISSUOMQTY")
+            tableData.Columns.Add("MCC_BATCHRQD")
+            tableData.Columns.Add("BELOWREORDER")
             Dim ItemTable As DataTable = CType(ViewState("ItemTable"), DataTable)
             ItemTable.CaseSensitive = True
 
@@ -90,7 +90,7 @@ Partial Class PharmacyStore_StoreIssueNew
                     For BatchCount = 0 To RptBatchData.Items.Count - 1
                         If CType(RptBatchData.Items(BatchCount).FindControl("chkSelBatch"), HtmlInputCheckBox).Checked = True Then
                             If CType(RptItemDetails.Items(ItmCount).FindControl("hidaltitcode"), HtmlInputHidden).Value <> "" Then
-                                AltDupCnt = VarDt.Select("SMC_ISSITCODE='" + CType(RptItemDetails.Items(ItmCount).FindControl("hidaltitcode"), HtmlInputHidden).Value + "' AND IT_CODE<>'" + CType(RptItemDetails.Items(ItmCount).FindControl("hidItCode"), HtmlInputHidden).Value + "'").Count
+                                AltDupCnt = tableData.Select("SMC_ISSITCODE='" + CType(RptItemDetails.Items(ItmCount).FindControl("hidaltitcode"), HtmlInputHidden).Value + "' AND IT_CODE<>'" + CType(RptItemDetails.Items(ItmCount).FindControl("hidItCode"), HtmlInputHidden).Value + "'").Count
                                 If AltDupCnt > 0 Then
                                     _genFun.RunScript(Me, "ShowError('Warning','Alternative Item Duplication');", False)
                                     CType(RptItemDetails.Items(ItmCount).FindControl("txtAlternativeItem"), HtmlInputText).Disabled = False
@@ -99,7 +99,7 @@ Partial Class PharmacyStore_StoreIssueNew
                                     Exit Sub
                                 End If
                             End If
-                            dr = VarDt.NewRow
+                            dr = tableData.NewRow
                             _genFun.ConvertToDate(CType(RptBatchData.Items(BatchCount).FindControl("hidExpDate"), HtmlInputHidden).Value, ITd_expdate, "dd/MM/yyyy")
                             _genFun.ConvertToDate(CType(RptBatchData.Items(BatchCount).FindControl("hidDocDate"), HtmlInputHidden).Value, itd_docdt, "dd/MM/yyyy")
                             HideQty = hidCurValue.Value - PrevQty
@@ -171,11 +171,11 @@ Partial Class PharmacyStore_StoreIssueNew
                             dr.Item("MCC_BATCHRQD") = CType(RptItemDetails.Items(ItmCount).FindControl("hiditembatchrqd"), HtmlInputHidden).Value
                             dr.Item("BELOWREORDER") = CType(RptItemDetails.Items(ItmCount).FindControl("hdnBelowReOrder"), HtmlInputHidden).Value
 
-                            VarDt.Rows.Add(dr)
+                            tableData.Rows.Add(dr)
                         End If
                     Next
                 Else
-                    dr = VarDt.NewRow
+                    dr = tableData.NewRow
                     If CType(RptItemDetails.Items(ItmCount).FindControl("hidExpDate"), HtmlInputHidden).Value.Trim.Length <> 0 Then
                         _genFun.ConvertToDate(CType(RptItemDetails.Items(ItmCount).FindControl("hidExpDate"), HtmlInputHidden).Value, ITd_expdate, "dd/MM/yyyy")
                         dr.Item("ITD_EXPDATE") = ITd_expdate
@@ -246,39 +246,38 @@ Partial Class PharmacyStore_StoreIssueNew
                     dr.Item("SRN_ISSUOMQTY") = CType(RptItemDetails.Items(ItmCount).FindControl("txtIssueQty"), HtmlInputText).Value
                     dr.Item("MCC_BATCHRQD") = CType(RptItemDetails.Items(ItmCount).FindControl("hiditembatchrqd"), HtmlInputHidden).Value
                     dr.Item("BELOWREORDER") = CType(RptItemDetails.Items(ItmCount).FindControl("hdnBelowReOrder"), HtmlInputHidden).Value
-                    VarDt.Rows.Add(dr)
+                    tableData.Rows.Add(dr)
                 End If
             Next
-            RptItemDetails.DataSource = VarDt
+            RptItemDetails.DataSource = tableData
             RptItemDetails.DataBind()
             TotIssueQty = 0
-            TotQty = 0
-            Dim itmVal As Double = 0
-            Dim DataItems = RptItemDetails.DataSource
+            TotAmount = 0
+            Dim itemRate As Double = 0
             For i = 0 To RptItemDetails.Items.Count - 1
                 With RptItemDetails
-                    itmVal = 0
+                    itemRate = 0
                     TotIssueQty = TotIssueQty + Val(CType(.Items(i).FindControl("txtIssueQty"), HtmlInputText).Value)
                     Select Case AmountOn
                         Case "M"
                             If CType(.Items(i).FindControl("hidMrpRate"), HtmlInputHidden).Value.Trim.Length <> 0 Then
 
-                                itmVal = CType(.Items(i).FindControl("hidMrpRate"), HtmlInputHidden).Value.Trim
+                                itemRate = CType(.Items(i).FindControl("hidMrpRate"), HtmlInputHidden).Value.Trim
                             End If
-                            TotQty = TotQty + (Val(CType(.Items(i).FindControl("txtIssueQty"), HtmlInputText).Value) * itmVal)
+                            TotAmount = TotAmount + (Val(CType(.Items(i).FindControl("txtIssueQty"), HtmlInputText).Value) * itemRate)
                         Case "P"
                             If CType(.Items(i).FindControl("hidPurRate"), HtmlInputHidden).Value.Trim.Length <> 0 Then
-                                itmVal = CType(.Items(i).FindControl("hidPurRate"), HtmlInputHidden).Value.Trim
+                                itemRate = CType(.Items(i).FindControl("hidPurRate"), HtmlInputHidden).Value.Trim
                             End If
-                            TotQty = TotQty + (Val(CType(.Items(i).FindControl("txtIssueQty"), HtmlInputText).Value) * itmVal)
+                            TotAmount = TotAmount + (Val(CType(.Items(i).FindControl("txtIssueQty"), HtmlInputText).Value) * itemRate)
                     End Select
                 End With
             Next
             lbltotissue.InnerText = FormatNumber(TotIssueQty, NoDecimal, TriState.UseDefault, TriState.UseDefault, TriState.False)
-            lblamount.InnerText = FormatNumber(TotQty, HonDecimal, TriState.UseDefault, TriState.UseDefault, TriState.False)
+            lblamount.InnerText = FormatNumber(TotAmount, HonDecimal, TriState.UseDefault, TriState.UseDefault, TriState.False)
             _genFun.RunScript(Me, "DisableBatchTxt();", True)
             _genFun.RunScript(Me, "pageHeight();SetQuantity('Y');", True)
-            ViewState("TableData") = VarDt
+            ViewState("TableData") = tableData
         Catch ex As Exception
             _genFun.AddToLogFile("Method : " & GetCurrentMethod().Name & " , " & "Exception: " & ex.Message & " Exception Path : " & Current.Request.RawUrl, ex, "", "")
             _genFun.RunScript(Me, "pageHeight();SetQuantity('Y');", True)
