@@ -17,7 +17,6 @@ Partial Class PharmacyStore_StoreIssueNew
             Dim drItems As DataRow
             Dim dtItems As DataTable
 
-            sRetValue = New Object
             If hidSicSlno.Value.Trim.Length = 0 Then
                 If ValidateControls() Then
                     Dim SryNo As String
@@ -251,24 +250,16 @@ Partial Class PharmacyStore_StoreIssueNew
             Dim dtBatchdetails As DataTable
             Dim ItCode As String
             Dim altitCode As String
-            Dim currtotalqty As String
-            Dim curraltitcode As String
             Dim UomType As String
-            Dim intValueToDeduct As Integer
-            Dim dblValueToDeduct As New Double
+            Dim dblUomQty As Double
             Dim intCalcUomQty As Integer
-            Dim i As Integer
-            Dim IssuedQty As Integer
-            Dim LocIssueQty As Integer
+            Dim BoxQty As Integer
+            Dim BatchQty As Integer
             dtBatchdetails = CType(Me.ViewState("Batchtable"), DataTable)
             dtBatchdetails.CaseSensitive = True
 
             ItCode = hidSelItCode.Value
             altitCode = hidSelAltItCode.Value
-            currtotalqty = hidCurValue.Value
-            curraltitcode = hidCurValue.Value
-            intValueToDeduct = 0
-            i = 0
             If altitCode <> "" Then
                 dtBatchdetails = New PharmacyStoreBLL().GetAlterItemsBatches(hidSrcslno.Value, Session("StoreCounter").ToString().Trim(), hdnApprovType.Value, hidOutlet.Value, ItCode, altitCode)
             Else
@@ -288,19 +279,19 @@ Partial Class PharmacyStore_StoreIssueNew
             For Each row As DataRow In dtBatchdetails.Rows
                 Dim itnstripVal As Integer
                 itnstripVal = CInt(row("ITN_STRIP"))
-                IssuedQty = CInt(row("ITN_PACK") * row("ITN_STRIP"))
-                LocIssueQty = CInt(FormatNumber(row("ITN_QTY"), 0))
+                BoxQty = CInt(row("ITN_PACK") * row("ITN_STRIP"))
+                BatchQty = CInt(FormatNumber(row("ITN_QTY"), 0))
 
                 If UomType = "B" Then
-                    dblValueToDeduct = LocIssueQty / IssuedQty
+                    dblUomQty = BatchQty / BoxQty
                 ElseIf UomType = "P" Then
-                    dblValueToDeduct = LocIssueQty / itnstripVal
+                    dblUomQty = BatchQty / itnstripVal
 
                 ElseIf UomType = "N" Then
-                    dblValueToDeduct = LocIssueQty
+                    dblUomQty = BatchQty
 
                 End If
-                intCalcUomQty = CInt(Math.Truncate(dblValueToDeduct))
+                intCalcUomQty = CInt(Math.Truncate(dblUomQty))
                 row("ITNUOMQTY") = intCalcUomQty
 
             Next
@@ -310,37 +301,37 @@ Partial Class PharmacyStore_StoreIssueNew
                 RptBatchData.DataSource = dtBatchdetails
                 RptBatchData.DataBind()
 
-                Dim vhidSelItemQty As Double
+                Dim vRemainingQty As Double
                 Dim totalissueuomqty As Double
                 Dim dblLocIssueQty As Double
                 Dim locitemqty As Double
-                Dim hidChkSelectBatch As Double
+                Dim selBatchQty As Double
 
-                vhidSelItemQty = Val(hdnSelItemQty.Value)
-                dblLocIssueQty = vhidSelItemQty
+                vRemainingQty = Val(hdnSelItemQty.Value)
+                dblLocIssueQty = vRemainingQty
                 For intBatch = 0 To RptBatchData.Items.Count - 1
                     locitemqty = Val(CType(RptBatchData.Items(intBatch).FindControl("hiduomtypeqty"), HtmlInputHidden).Value)
-                    If vhidSelItemQty > 0 And locitemqty > 0 Then
+                    If vRemainingQty > 0 And locitemqty > 0 Then
                         CType(RptBatchData.Items(intBatch).FindControl("chkSelBatch"), HtmlInputCheckBox).Checked = True
-                        vhidSelItemQty = vhidSelItemQty - locitemqty
+                        vRemainingQty = vRemainingQty - locitemqty
                     End If
                 Next
                 totalissueuomqty = 0
-                vhidSelItemQty = dblLocIssueQty
+                vRemainingQty = dblLocIssueQty
                 For intBatch = 0 To RptBatchData.Items.Count - 1
                     If CType(RptBatchData.Items(intBatch).FindControl("chkSelBatch"), HtmlInputCheckBox).Checked Then
-                        hidChkSelectBatch = Val(CType(RptBatchData.Items(intBatch).FindControl("hiduomtypeqty"), HtmlInputHidden).Value)
-                        totalissueuomqty = Val(totalissueuomqty + hidChkSelectBatch)
-                        If vhidSelItemQty > 0 Then
-                            If vhidSelItemQty > hidChkSelectBatch Then
-                                CType(RptBatchData.Items(intBatch).FindControl("hidbatchsetqty"), HtmlInputHidden).Value = hidChkSelectBatch
-                                vhidSelItemQty = vhidSelItemQty - hidChkSelectBatch
-                            ElseIf vhidSelItemQty < hidChkSelectBatch Then
-                                CType(RptBatchData.Items(intBatch).FindControl("hidbatchsetqty"), HtmlInputHidden).Value = vhidSelItemQty
-                                vhidSelItemQty = 0
-                            ElseIf vhidSelItemQty = hidChkSelectBatch Then
-                                CType(RptBatchData.Items(intBatch).FindControl("hidbatchsetqty"), HtmlInputHidden).Value = vhidSelItemQty
-                                vhidSelItemQty = 0
+                        selBatchQty = Val(CType(RptBatchData.Items(intBatch).FindControl("hiduomtypeqty"), HtmlInputHidden).Value)
+                        totalissueuomqty = Val(totalissueuomqty + selBatchQty)
+                        If vRemainingQty > 0 Then
+                            If vRemainingQty > selBatchQty Then
+                                CType(RptBatchData.Items(intBatch).FindControl("hidbatchsetqty"), HtmlInputHidden).Value = selBatchQty
+                                vRemainingQty = vRemainingQty - selBatchQty
+                            ElseIf vRemainingQty < selBatchQty Then
+                                CType(RptBatchData.Items(intBatch).FindControl("hidbatchsetqty"), HtmlInputHidden).Value = vRemainingQty
+                                vRemainingQty = 0
+                            ElseIf vRemainingQty = selBatchQty Then
+                                CType(RptBatchData.Items(intBatch).FindControl("hidbatchsetqty"), HtmlInputHidden).Value = vRemainingQty
+                                vRemainingQty = 0
                             End If
                         End If
                     End If
