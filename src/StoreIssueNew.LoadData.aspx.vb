@@ -33,30 +33,29 @@ Partial Public Class PharmacyStore_StoreIssueNew
             ' Distinct over the header columns folds the per-item rows into one row per issue, and
             ' row 0 is read as the issue header. If the lookup returns no rows, Rows(0) throws and
             ' the catch below logs it, leaving the fields partly filled.
-            Dim _DTDirect As DataTable = _dv.ToTable(_uniquevalues, _columnsarray)
+            Dim _dtHeader As DataTable = _dv.ToTable(_uniquevalues, _columnsarray)
             ' A null date shows blank. Otherwise the date is shown as dd/MM/yyyy.
-            Div_Issue_Date.InnerText = If(IsDBNull(_DTDirect.Rows(0)("SID_DATE")) = False, New GenFunction().GetDateString(CDate(_DTDirect.Rows(0)("SID_DATE")), "dd/MM/yyyy"), "")
-            Div_Request_Date.InnerText = If(IsDBNull(_DTDirect.Rows(0)("SRD_DATE")) = False, New GenFunction().GetDateString(CDate(_DTDirect.Rows(0)("SRD_DATE")), "dd/MM/yyyy"), "")
-            txtIssuedBy.Value = If(IsDBNull(_DTDirect.Rows(0)("SIC_ISSUEDBY")) = False, _DTDirect.Rows(0)("SIC_ISSUEDBY"), "")
-            txtManIndentNo.Value = If(IsDBNull(_DTDirect.Rows(0)("SIC_MANINNO")) = False, _DTDirect.Rows(0)("SIC_MANINNO"), "")
-            txtReceivedBy.Value = If(IsDBNull(_DTDirect.Rows(0)("SIC_RECVDBY")) = False, _DTDirect.Rows(0)("SIC_RECVDBY"), "")
-            txtReqNo.Value = If(IsDBNull(_DTDirect.Rows(0)("ReqNo")) = False, _DTDirect.Rows(0)("ReqNo"), "")
-            txtOutlet.Value = If(IsDBNull(_DTDirect.Rows(0)("OUC_DESC")) = False, _DTDirect.Rows(0)("OUC_DESC"), "")
-            divOutletView.InnerHtml = If(IsDBNull(_DTDirect.Rows(0)("OUC_DESC")) = False, _DTDirect.Rows(0)("OUC_DESC"), "")
-            hidOutlet.Value = If(IsDBNull(_DTDirect.Rows(0)("OU_CODE")) = False, _DTDirect.Rows(0)("OU_CODE"), "")
-            hidsrslno.Value = If(IsDBNull(_DTDirect.Rows(0)("SR_NO")) = False, _DTDirect.Rows(0)("SR_NO"), "")
-            Dim Slno1 As Integer = 0
+            Div_Issue_Date.InnerText = If(IsDBNull(_dtHeader.Rows(0)("SID_DATE")) = False, New GenFunction().GetDateString(CDate(_dtHeader.Rows(0)("SID_DATE")), "dd/MM/yyyy"), "")
+            Div_Request_Date.InnerText = If(IsDBNull(_dtHeader.Rows(0)("SRD_DATE")) = False, New GenFunction().GetDateString(CDate(_dtHeader.Rows(0)("SRD_DATE")), "dd/MM/yyyy"), "")
+            txtIssuedBy.Value = If(IsDBNull(_dtHeader.Rows(0)("SIC_ISSUEDBY")) = False, _dtHeader.Rows(0)("SIC_ISSUEDBY"), "")
+            txtManIndentNo.Value = If(IsDBNull(_dtHeader.Rows(0)("SIC_MANINNO")) = False, _dtHeader.Rows(0)("SIC_MANINNO"), "")
+            txtReceivedBy.Value = If(IsDBNull(_dtHeader.Rows(0)("SIC_RECVDBY")) = False, _dtHeader.Rows(0)("SIC_RECVDBY"), "")
+            txtReqNo.Value = If(IsDBNull(_dtHeader.Rows(0)("ReqNo")) = False, _dtHeader.Rows(0)("ReqNo"), "")
+            txtOutlet.Value = If(IsDBNull(_dtHeader.Rows(0)("OUC_DESC")) = False, _dtHeader.Rows(0)("OUC_DESC"), "")
+            divOutletView.InnerHtml = If(IsDBNull(_dtHeader.Rows(0)("OUC_DESC")) = False, _dtHeader.Rows(0)("OUC_DESC"), "")
+            hidOutlet.Value = If(IsDBNull(_dtHeader.Rows(0)("OU_CODE")) = False, _dtHeader.Rows(0)("OU_CODE"), "")
+            hidsrslno.Value = If(IsDBNull(_dtHeader.Rows(0)("SR_NO")) = False, _dtHeader.Rows(0)("SR_NO"), "")
             ' CDbl throws on a DBNull amount, which ends in the catch. TriState.False drops the
             ' leading zero, so 0.5 with HonDecimal = 2 shows ".50".
-            lblamount.InnerText = FormatNumber(CDbl(_DTDirect.Rows(0)("SIN_AMOUNT")), HonDecimal, , , TriState.False)
+            lblamount.InnerText = FormatNumber(CDbl(_dtHeader.Rows(0)("SIN_AMOUNT")), HonDecimal, , , TriState.False)
             ' The quantity is summed over every item row of the full table, not the distinct
             ' header table.
             lbltotissue.InnerText = FormatNumber(_dt.Compute("SUM(SIN_QTY)", ""), NoDecimal, , , TriState.False)
             divIssueNo.Visible = True
-            divIssueNo.InnerHtml = _DTDirect.Rows(0)("SI_NO")
+            divIssueNo.InnerHtml = _dtHeader.Rows(0)("SI_NO")
             tempIssueNo.Visible = False
             ' On a cancelled issue, delete, print and delivery are disabled.
-            If _DTDirect.Rows(0)("SIC_CANCEL") = "Y" Then
+            If _dtHeader.Rows(0)("SIC_CANCEL") = "Y" Then
                 divCancel.Visible = True
                 btSave.Disabled = True
                 btnPrint.Disabled = True
@@ -69,7 +68,7 @@ Partial Public Class PharmacyStore_StoreIssueNew
             End If
             ' The value must match an MH_Code bound by LoadHospital. If the list already holds
             ' items and the code is missing, the setter throws.
-            ddlHospital.SelectedValue = If(IsDBNull(_DTDirect.Rows(0)("SIC_DESTMHCODE")) = False, _DTDirect.Rows(0)("SIC_DESTMHCODE"), "")
+            ddlHospital.SelectedValue = If(IsDBNull(_dtHeader.Rows(0)("SIC_DESTMHCODE")) = False, _dtHeader.Rows(0)("SIC_DESTMHCODE"), "")
             txtIssuedBy.Disabled = True
             txtManIndentNo.Disabled = True
             txtReceivedBy.Disabled = True

@@ -9,11 +9,10 @@ Partial Public Class PharmacyStore_StoreIssueNew
         Try
             _genFun.CheckSession()
             Dim settingsBLL = New Cylaza.Mediware.CAS.Domain.SettingsBLL()
-            Dim criteria As Criteria
-            Dim hopsDisplay As HospitalSettingsDto = settingsBLL.GetHospitalSettings
-            If Not IsNothing(hopsDisplay) Then
-                ViewState("CentralHospital") = hopsDisplay.CentralStore
-                If hopsDisplay.CentralStore = True Then
+            Dim hospitalSettings As HospitalSettingsDto = settingsBLL.GetHospitalSettings
+            If Not IsNothing(hospitalSettings) Then
+                ViewState("CentralHospital") = hospitalSettings.CentralStore
+                If hospitalSettings.CentralStore = True Then
                     hospname.Visible = True
                     divHospital.Visible = True
                     ' Hospitals are loaded only on first load. On postback the drop-down keeps the
@@ -41,7 +40,6 @@ Partial Public Class PharmacyStore_StoreIssueNew
             btnDelivery.Visible = False
             btSave.Visible = True
 
-            criteria = New Criteria()
             Dim dt As DataTable = _PharmacyStoreBLL.GetInventorySettingsForHospital()
             ' Row 0 is read without a count check. An empty settings table raises an exception
             ' into the Catch below, and the rest of the setup is skipped.
@@ -155,8 +153,8 @@ Partial Public Class PharmacyStore_StoreIssueNew
     ''' logged, and the page goes on loading.
     ''' </summary>
     Private Sub SelectSlNo()
-        Dim tempSiNo = New Object
-        Dim Store = New Object
+        Dim tempSiNo As Object
+        Dim Store As Object
         Try
             Store = Session("StoreCounter").ToString()
             Dim BLLStoreIssue = New Cylaza.Mediware.CAS.Domain.PharmacyStoreBLL

@@ -203,13 +203,10 @@ Partial Class PharmacyStore_StoreIssueNew
                                     qoh = FormatNumber(CDbl(CType(.Items(i).FindControl("hidQoh"), HtmlInputHidden).Value), NoDecimal, TriState.UseDefault, TriState.UseDefault, TriState.False)
                                     pack = FormatNumber(CDbl(CType(.Items(i).FindControl("hidReqQty"), HtmlInputHidden).Value), NoDecimal, TriState.UseDefault, TriState.UseDefault, TriState.False)
                                     stockqty = FormatNumber(CDbl(CType(.Items(i).FindControl("hdnMedUnitQty"), HtmlInputHidden).Value), NoDecimal, TriState.UseDefault, TriState.UseDefault, TriState.False)
-                                    Dim openOUT As String = "N"
-                                    If openOUT = "N" Then
-                                        ' Each row's unit selector is reset to its first entry and
-                                        ' hdnUnit to "N" on every search.
-                                        CType(.Items(i).FindControl("Sel_Unit"), HtmlSelect).SelectedIndex = 0
-                                        CType(.Items(i).FindControl("hdnUnit"), HtmlInputHidden).Value = "N"
-                                    End If
+                                    ' Each row's unit selector is reset to its first entry and
+                                    ' hdnUnit to "N" on every search.
+                                    CType(.Items(i).FindControl("Sel_Unit"), HtmlSelect).SelectedIndex = 0
+                                    CType(.Items(i).FindControl("hdnUnit"), HtmlInputHidden).Value = "N"
                                     ' Val of an empty quantity box is 0, so blank rows add nothing
                                     ' to the totals.
                                     qty = qty + Val(CType(.Items(i).FindControl("txtNoQty"), HtmlInputText).Value)
@@ -309,7 +306,6 @@ Partial Class PharmacyStore_StoreIssueNew
                                     gen.RunScript(Me, "$('#divPageNo').show();", True)
                                 End If
                             Else
-                                'Phase-2-point 1 - paging
                                 If reqcount > maxitems And maxitems > 0 Then
                                     hdnpage.Value = "Y"
                                     gen.RunScript(Me, "$('#divPageNo').show();", True)
